@@ -1,0 +1,1116 @@
+Namespace Petanque_CUP
+Partial Class frm_Main
+    Inherits System.Windows.Forms.Form
+
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me._components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_Main))
+        Me.SplitContainer1 = New System.Windows.Forms.SplitContainer()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.PictureBox1 = New System.Windows.Forms.Button()
+        Me.btn_ShareNet = New System.Windows.Forms.Button()
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox()
+        Me.ButtonOne = New System.Windows.Forms.Button()
+        Me.ButtonTwo = New System.Windows.Forms.Button()
+        Me.btn_InfosEquipes = New System.Windows.Forms.Button()
+        Me.btn_BreveEtape = New System.Windows.Forms.Button()
+        Me.btn_SuivantEtape = New System.Windows.Forms.Button()
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.GroupBox3 = New System.Windows.Forms.GroupBox()
+        Me.btn_EffacerNom = New System.Windows.Forms.Button()
+        Me.BitBtn_del_joueur = New System.Windows.Forms.Button()
+        Me.txt_PrenomEquipe = New System.Windows.Forms.TextBox()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.txt_NomEquipe = New System.Windows.Forms.TextBox()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.TextBox3 = New System.Windows.Forms.TextBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.GridControl1 = New System.Windows.Forms.DataGridView()
+        Me.CheckBoxColumnOne = New System.Windows.Forms.DataGridViewCheckBoxColumn()
+        Me.ContextMenuEquipesJoueur = New System.Windows.Forms.ContextMenuStrip(Me._components)
+        Me.CopierToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CopierLaVueToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SplitContainer2 = New System.Windows.Forms.SplitContainer()
+        Me.SplitContainer3 = New System.Windows.Forms.SplitContainer()
+        Me.GridControl_match = New System.Windows.Forms.DataGridView()
+        Me.CheckBoxColumnTwo = New System.Windows.Forms.DataGridViewCheckBoxColumn()
+        Me.ColumnSeven = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ColumnEight = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ColumnNine = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ColumnTen = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ImageColumnOne = New System.Windows.Forms.DataGridViewImageColumn()
+        Me.ColumnEleven = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ColumnTwelve = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.MenuRVM = New System.Windows.Forms.ContextMenuStrip(Me._components)
+        Me.RafraichirLaVueToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Button12 = New System.Windows.Forms.Button()
+        Me.Label17 = New System.Windows.Forms.Label()
+        Me.Button10 = New System.Windows.Forms.Button()
+        Me.Button11 = New System.Windows.Forms.Button()
+        Me.GridControl_equipes = New System.Windows.Forms.DataGridView()
+        Me.ColumnThirteen = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ColumnFourteen = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ColumnFifteen = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ColumnSixteen = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ColumnSeventeen = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ColumnEighteen = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
+        Me.ToolStripStatusLabel4 = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.lbl_num_type_sql_statut = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.lbl_date = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.lbl_version = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.lbl_name_db = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.lbl_comp_és_saison = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip()
+        Me.btn_new = New System.Windows.Forms.ToolStripButton()
+        Me.btn_open = New System.Windows.Forms.ToolStripButton()
+        Me.btn_save = New System.Windows.Forms.ToolStripButton()
+        Me.btn_printer = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolbarBtton_add_team = New System.Windows.Forms.ToolStripButton()
+        Me.ToolbarBtton_add_player = New System.Windows.Forms.ToolStripButton()
+        Me.ToolbarBtton_add_coach = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.btn_manage_sponsor = New System.Windows.Forms.ToolStripButton()
+        Me.TabControl1 = New System.Windows.Forms.TabControl()
+        Me.TabPage_Equipes_Joueurs = New System.Windows.Forms.TabPage()
+        Me.TabPage2 = New System.Windows.Forms.TabPage()
+        Me.TabCoupeOption = New System.Windows.Forms.TabPage()
+        Me.TextBox_DT = New System.Windows.Forms.TextBox()
+        Me.TextBox_2 = New System.Windows.Forms.TextBox()
+        Me.TextBox_1 = New System.Windows.Forms.TextBox()
+        Me.lbl_imageCup = New System.Windows.Forms.PictureBox()
+        Me.dataGridView_prog = New System.Windows.Forms.DataGridView()
+        Me.ColumnNineteen = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ColumnTwenty = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ResultWonColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ResultLostColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.PointsScoredColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.PointsConcededColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ResultDiffColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Label16 = New System.Windows.Forms.Label()
+        Me.lbl_date_label = New System.Windows.Forms.Label()
+        Me.ImageColumnTwo = New System.Windows.Forms.DataGridViewImageColumn()
+        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.OuvrirToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
+        Me.EnregistrerToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.EnregistrerSousToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ImprimerToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator5 = New System.Windows.Forms.ToolStripSeparator()
+        Me.QuitterToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem8 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem9 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem10 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator6 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripMenuItem11 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem12 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem14 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator7 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripMenuItem15 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem13 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItemOne = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SeparatorOne = New System.Windows.Forms.ToolStripSeparator()
+        Me.MenuItemTwo = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItemThree = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SeparatorThree = New System.Windows.Forms.ToolStripSeparator()
+        Me.MenuItemTen = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItemThirteen = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItemTwelve = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItemFourteen = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItemEleven = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItemFifteen = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItemFour = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItemFive = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItemSix = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SeparatorTwo = New System.Windows.Forms.ToolStripSeparator()
+        Me.MenuItemSeven = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItemEight = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItemNine = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MainMenuStrip = New System.Windows.Forms.MenuStrip()
+        Me.ColumnOne = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ColumnTwo = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ColumnThree = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ColumnFour = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ColumnFive = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ColumnSix = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.BindingSource_Player_team = New System.Windows.Forms.BindingSource(Me._components)
+        CType(Me.SplitContainer1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SplitContainer1.Panel1.SuspendLayout()
+        Me.SplitContainer1.Panel2.SuspendLayout()
+        Me.SplitContainer1.SuspendLayout()
+        Me.GroupBox1.SuspendLayout()
+        Me.GroupBox2.SuspendLayout()
+        Me.GroupBox3.SuspendLayout()
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.ContextMenuEquipesJoueur.SuspendLayout()
+        CType(Me.SplitContainer2, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SplitContainer2.Panel1.SuspendLayout()
+        Me.SplitContainer2.Panel2.SuspendLayout()
+        Me.SplitContainer2.SuspendLayout()
+        CType(Me.SplitContainer3, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SplitContainer3.Panel1.SuspendLayout()
+        Me.SplitContainer3.Panel2.SuspendLayout()
+        Me.SplitContainer3.SuspendLayout()
+        CType(Me.GridControl_match, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.MenuRVM.SuspendLayout()
+        CType(Me.GridControl_equipes, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.StatusStrip1.SuspendLayout()
+        Me.ToolStrip1.SuspendLayout()
+        Me.TabControl1.SuspendLayout()
+        Me.TabPage_Equipes_Joueurs.SuspendLayout()
+        Me.TabPage2.SuspendLayout()
+        Me.TabCoupeOption.SuspendLayout()
+        CType(Me.lbl_imageCup, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dataGridView_prog, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.MainMenuStrip.SuspendLayout()
+        CType(Me.BindingSource_Player_team, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'SplitContainer1
+        '
+        Me.SplitContainer1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        resources.ApplyResources(Me.SplitContainer1, "SplitContainer1")
+        Me.SplitContainer1.FixedPanel = System.Windows.Forms.FixedPanel.Panel1
+        Me.SplitContainer1.Name = "SplitContainer1"
+        '
+        'SplitContainer1.Panel1
+        '
+        Me.SplitContainer1.Panel1.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.SplitContainer1.Panel1.Controls.Add(Me.GroupBox1)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.GroupBox2)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.GroupBox3)
+        '
+        'SplitContainer1.Panel2
+        '
+        Me.SplitContainer1.Panel2.Controls.Add(Me.GridControl1)
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Controls.Add(Me.PictureBox1)
+        Me.GroupBox1.Controls.Add(Me.btn_ShareNet)
+        resources.ApplyResources(Me.GroupBox1, "GroupBox1")
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.TabStop = False
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Image = My.Resources.Resource_PCUP.view_list_text_3
+        resources.ApplyResources(Me.PictureBox1, "PictureBox1")
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.UseVisualStyleBackColor = True
+        '
+        'btn_ShareNet
+        '
+        Me.btn_ShareNet.Image = My.Resources.Resource_PCUP.share
+        resources.ApplyResources(Me.btn_ShareNet, "btn_ShareNet")
+        Me.btn_ShareNet.Name = "btn_ShareNet"
+        Me.btn_ShareNet.UseVisualStyleBackColor = True
+        '
+        'GroupBox2
+        '
+        Me.GroupBox2.Controls.Add(Me.ButtonOne)
+        Me.GroupBox2.Controls.Add(Me.ButtonTwo)
+        Me.GroupBox2.Controls.Add(Me.btn_InfosEquipes)
+        Me.GroupBox2.Controls.Add(Me.btn_BreveEtape)
+        Me.GroupBox2.Controls.Add(Me.btn_SuivantEtape)
+        Me.GroupBox2.Controls.Add(Me.Button1)
+        resources.ApplyResources(Me.GroupBox2, "GroupBox2")
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.TabStop = False
+        '
+        'ButtonOne
+        '
+        resources.ApplyResources(Me.ButtonOne, "ButtonOne")
+        Me.ButtonOne.Name = "ButtonOne"
+        Me.ButtonOne.UseVisualStyleBackColor = True
+        '
+        'ButtonTwo
+        '
+        resources.ApplyResources(Me.ButtonTwo, "ButtonTwo")
+        Me.ButtonTwo.Name = "ButtonTwo"
+        Me.ButtonTwo.UseVisualStyleBackColor = True
+        '
+        'btn_InfosEquipes
+        '
+        Me.btn_InfosEquipes.Image = My.Resources.Resource_PCUP.list_add_font
+        resources.ApplyResources(Me.btn_InfosEquipes, "btn_InfosEquipes")
+        Me.btn_InfosEquipes.Name = "btn_InfosEquipes"
+        Me.btn_InfosEquipes.UseVisualStyleBackColor = True
+        '
+        'btn_BreveEtape
+        '
+        Me.btn_BreveEtape.Image = My.Resources.Resource_PCUP.user_group_new_2
+        resources.ApplyResources(Me.btn_BreveEtape, "btn_BreveEtape")
+        Me.btn_BreveEtape.Name = "btn_BreveEtape"
+        Me.btn_BreveEtape.UseVisualStyleBackColor = True
+        '
+        'btn_SuivantEtape
+        '
+        Me.btn_SuivantEtape.Image = My.Resources.Resource_PCUP.user_group_properties
+        resources.ApplyResources(Me.btn_SuivantEtape, "btn_SuivantEtape")
+        Me.btn_SuivantEtape.Name = "btn_SuivantEtape"
+        Me.btn_SuivantEtape.UseVisualStyleBackColor = True
+        '
+        'Button1
+        '
+        Me.Button1.Image = My.Resources.Resource_PCUP.user_group_delete_2
+        resources.ApplyResources(Me.Button1, "Button1")
+        Me.Button1.Name = "Button1"
+        Me.Button1.UseVisualStyleBackColor = True
+        '
+        'GroupBox3
+        '
+        Me.GroupBox3.Controls.Add(Me.btn_EffacerNom)
+        Me.GroupBox3.Controls.Add(Me.BitBtn_del_joueur)
+        Me.GroupBox3.Controls.Add(Me.txt_PrenomEquipe)
+        Me.GroupBox3.Controls.Add(Me.Label3)
+        Me.GroupBox3.Controls.Add(Me.txt_NomEquipe)
+        Me.GroupBox3.Controls.Add(Me.Label2)
+        Me.GroupBox3.Controls.Add(Me.TextBox3)
+        Me.GroupBox3.Controls.Add(Me.Label1)
+        resources.ApplyResources(Me.GroupBox3, "GroupBox3")
+        Me.GroupBox3.Name = "GroupBox3"
+        Me.GroupBox3.TabStop = False
+        '
+        'btn_EffacerNom
+        '
+        Me.btn_EffacerNom.Image = My.Resources.Resource_PCUP.zoom
+        resources.ApplyResources(Me.btn_EffacerNom, "btn_EffacerNom")
+        Me.btn_EffacerNom.Name = "btn_EffacerNom"
+        Me.btn_EffacerNom.UseVisualStyleBackColor = True
+        '
+        'BitBtn_del_joueur
+        '
+        Me.BitBtn_del_joueur.Image = My.Resources.Resource_PCUP.edit_redo_3
+        resources.ApplyResources(Me.BitBtn_del_joueur, "BitBtn_del_joueur")
+        Me.BitBtn_del_joueur.Name = "BitBtn_del_joueur"
+        Me.BitBtn_del_joueur.UseVisualStyleBackColor = True
+        '
+        'txt_PrenomEquipe
+        '
+        resources.ApplyResources(Me.txt_PrenomEquipe, "txt_PrenomEquipe")
+        Me.txt_PrenomEquipe.Name = "txt_PrenomEquipe"
+        '
+        'Label3
+        '
+        resources.ApplyResources(Me.Label3, "Label3")
+        Me.Label3.Name = "Label3"
+        '
+        'txt_NomEquipe
+        '
+        resources.ApplyResources(Me.txt_NomEquipe, "txt_NomEquipe")
+        Me.txt_NomEquipe.Name = "txt_NomEquipe"
+        '
+        'Label2
+        '
+        resources.ApplyResources(Me.Label2, "Label2")
+        Me.Label2.Name = "Label2"
+        '
+        'TextBox3
+        '
+        resources.ApplyResources(Me.TextBox3, "TextBox3")
+        Me.TextBox3.Name = "TextBox3"
+        '
+        'Label1
+        '
+        resources.ApplyResources(Me.Label1, "Label1")
+        Me.Label1.Name = "Label1"
+        '
+        'GridControl1
+        '
+        Me.GridControl1.AllowUserToAddRows = False
+        Me.GridControl1.AllowUserToDeleteRows = False
+        Me.GridControl1.AllowUserToOrderColumns = True
+        Me.GridControl1.AutoGenerateColumns = False
+        Me.GridControl1.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.GridControl1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.GridControl1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ColumnOne, Me.CheckBoxColumnOne, Me.ColumnTwo, Me.ColumnThree, Me.ColumnFour, Me.ColumnFive, Me.ColumnSix})
+        Me.GridControl1.DataSource = Me.BindingSource_Player_team
+        resources.ApplyResources(Me.GridControl1, "GridControl1")
+        Me.GridControl1.Name = "GridControl1"
+        Me.GridControl1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        '
+        'CheckBoxColumnOne
+        '
+        Me.CheckBoxColumnOne.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
+        Me.CheckBoxColumnOne.ContextMenuStrip = Me.ContextMenuEquipesJoueur
+        Me.CheckBoxColumnOne.DataPropertyName = "checked_joueur"
+        Me.CheckBoxColumnOne.FalseValue = "Non"
+        resources.ApplyResources(Me.CheckBoxColumnOne, "CheckBoxColumnOne")
+        Me.CheckBoxColumnOne.Name = "CheckBoxColumnOne"
+        Me.CheckBoxColumnOne.TrueValue = "Oui"
+        '
+        'ContextMenuEquipesJoueur
+        '
+        Me.ContextMenuEquipesJoueur.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CopierToolStripMenuItem, Me.CopierLaVueToolStripMenuItem})
+        Me.ContextMenuEquipesJoueur.Name = "ContextMenuEquipesJoueur"
+        resources.ApplyResources(Me.ContextMenuEquipesJoueur, "ContextMenuEquipesJoueur")
+        '
+        'CopierToolStripMenuItem
+        '
+        Me.CopierToolStripMenuItem.Name = "CopierToolStripMenuItem"
+        resources.ApplyResources(Me.CopierToolStripMenuItem, "CopierToolStripMenuItem")
+        '
+        'CopierLaVueToolStripMenuItem
+        '
+        Me.CopierLaVueToolStripMenuItem.Name = "CopierLaVueToolStripMenuItem"
+        resources.ApplyResources(Me.CopierLaVueToolStripMenuItem, "CopierLaVueToolStripMenuItem")
+        '
+        'SplitContainer2
+        '
+        resources.ApplyResources(Me.SplitContainer2, "SplitContainer2")
+        Me.SplitContainer2.Name = "SplitContainer2"
+        '
+        'SplitContainer2.Panel1
+        '
+        Me.SplitContainer2.Panel1.Controls.Add(Me.SplitContainer3)
+        '
+        'SplitContainer2.Panel2
+        '
+        Me.SplitContainer2.Panel2.Controls.Add(Me.GridControl_equipes)
+        '
+        'SplitContainer3
+        '
+        resources.ApplyResources(Me.SplitContainer3, "SplitContainer3")
+        Me.SplitContainer3.Name = "SplitContainer3"
+        '
+        'SplitContainer3.Panel1
+        '
+        Me.SplitContainer3.Panel1.Controls.Add(Me.GridControl_match)
+        '
+        'SplitContainer3.Panel2
+        '
+        Me.SplitContainer3.Panel2.Controls.Add(Me.Button12)
+        Me.SplitContainer3.Panel2.Controls.Add(Me.Label17)
+        Me.SplitContainer3.Panel2.Controls.Add(Me.Button10)
+        Me.SplitContainer3.Panel2.Controls.Add(Me.Button11)
+        '
+        'GridControl_match
+        '
+        Me.GridControl_match.AllowUserToAddRows = False
+        Me.GridControl_match.AllowUserToDeleteRows = False
+        Me.GridControl_match.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.GridControl_match.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.GridControl_match.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.CheckBoxColumnTwo, Me.ColumnSeven, Me.ColumnEight, Me.ColumnNine, Me.ColumnTen, Me.ImageColumnOne, Me.ColumnEleven, Me.ColumnTwelve})
+        Me.GridControl_match.ContextMenuStrip = Me.MenuRVM
+        resources.ApplyResources(Me.GridControl_match, "GridControl_match")
+        Me.GridControl_match.MinimumSize = New System.Drawing.Size(400, 0)
+        Me.GridControl_match.Name = "GridControl_match"
+        '
+        'CheckBoxColumnTwo
+        '
+        Me.CheckBoxColumnTwo.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
+        Me.CheckBoxColumnTwo.ContextMenuStrip = Me.ContextMenuEquipesJoueur
+        Me.CheckBoxColumnTwo.FalseValue = "Non"
+        Me.CheckBoxColumnTwo.FillWeight = 10.0!
+        resources.ApplyResources(Me.CheckBoxColumnTwo, "CheckBoxColumnTwo")
+        Me.CheckBoxColumnTwo.IndeterminateValue = "Non"
+        Me.CheckBoxColumnTwo.Name = "CheckBoxColumnTwo"
+        Me.CheckBoxColumnTwo.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.CheckBoxColumnTwo.TrueValue = "Oui"
+        '
+        'ColumnSeven
+        '
+        Me.ColumnSeven.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
+        resources.ApplyResources(Me.ColumnSeven, "ColumnSeven")
+        Me.ColumnSeven.Name = "ColumnSeven"
+        '
+        'ColumnEight
+        '
+        Me.ColumnEight.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
+        resources.ApplyResources(Me.ColumnEight, "ColumnEight")
+        Me.ColumnEight.Name = "ColumnEight"
+        '
+        'ColumnNine
+        '
+        resources.ApplyResources(Me.ColumnNine, "ColumnNine")
+        Me.ColumnNine.Name = "ColumnNine"
+        Me.ColumnNine.ReadOnly = True
+        '
+        'ColumnTen
+        '
+        Me.ColumnTen.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
+        resources.ApplyResources(Me.ColumnTen, "ColumnTen")
+        Me.ColumnTen.MaxInputLength = 2
+        Me.ColumnTen.Name = "ColumnTen"
+        '
+        'ImageColumnOne
+        '
+        Me.ImageColumnOne.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
+        resources.ApplyResources(Me.ImageColumnOne, "ImageColumnOne")
+        Me.ImageColumnOne.Image = CType(resources.GetObject("ImageColumnOne.Image"), System.Drawing.Image)
+        Me.ImageColumnOne.Name = "ImageColumnOne"
+        Me.ImageColumnOne.ReadOnly = True
+        '
+        'ColumnEleven
+        '
+        Me.ColumnEleven.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
+        resources.ApplyResources(Me.ColumnEleven, "ColumnEleven")
+        Me.ColumnEleven.MaxInputLength = 2
+        Me.ColumnEleven.Name = "ColumnEleven"
+        Me.ColumnEleven.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
+        '
+        'ColumnTwelve
+        '
+        resources.ApplyResources(Me.ColumnTwelve, "ColumnTwelve")
+        Me.ColumnTwelve.Name = "ColumnTwelve"
+        Me.ColumnTwelve.ReadOnly = True
+        Me.ColumnTwelve.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
+        '
+        'MenuRVM
+        '
+        Me.MenuRVM.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RafraichirLaVueToolStripMenuItem})
+        Me.MenuRVM.Name = "MenuRVM"
+        resources.ApplyResources(Me.MenuRVM, "MenuRVM")
+        '
+        'RafraichirLaVueToolStripMenuItem
+        '
+        Me.RafraichirLaVueToolStripMenuItem.Image = My.Resources.Resource_PCUP.view_refresh_2
+        Me.RafraichirLaVueToolStripMenuItem.Name = "RafraichirLaVueToolStripMenuItem"
+        resources.ApplyResources(Me.RafraichirLaVueToolStripMenuItem, "RafraichirLaVueToolStripMenuItem")
+        '
+        'Button12
+        '
+        resources.ApplyResources(Me.Button12, "Button12")
+        Me.Button12.Name = "Button12"
+        Me.Button12.UseVisualStyleBackColor = True
+        '
+        'Label17
+        '
+        resources.ApplyResources(Me.Label17, "Label17")
+        Me.Label17.Name = "Label17"
+        '
+        'Button10
+        '
+        resources.ApplyResources(Me.Button10, "Button10")
+        Me.Button10.Image = My.Resources.Resource_PCUP.media_seek_backward_2
+        Me.Button10.Name = "Button10"
+        Me.Button10.UseVisualStyleBackColor = True
+        '
+        'Button11
+        '
+        resources.ApplyResources(Me.Button11, "Button11")
+        Me.Button11.Image = My.Resources.Resource_PCUP.media_seek_forward_2
+        Me.Button11.Name = "Button11"
+        Me.Button11.UseVisualStyleBackColor = True
+        '
+        'GridControl_equipes
+        '
+        Me.GridControl_equipes.AllowUserToAddRows = False
+        Me.GridControl_equipes.AllowUserToDeleteRows = False
+        Me.GridControl_equipes.AllowUserToOrderColumns = True
+        Me.GridControl_equipes.AllowUserToResizeRows = False
+        Me.GridControl_equipes.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.GridControl_equipes.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.GridControl_equipes.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ColumnThirteen, Me.ColumnFourteen, Me.ColumnFifteen, Me.ColumnSixteen, Me.ColumnSeventeen, Me.ColumnEighteen})
+        resources.ApplyResources(Me.GridControl_equipes, "GridControl_equipes")
+        Me.GridControl_equipes.Name = "GridControl_equipes"
+        Me.GridControl_equipes.ReadOnly = True
+        Me.GridControl_equipes.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        '
+        'ColumnThirteen
+        '
+        resources.ApplyResources(Me.ColumnThirteen, "ColumnThirteen")
+        Me.ColumnThirteen.Name = "ColumnThirteen"
+        Me.ColumnThirteen.ReadOnly = True
+        '
+        'ColumnFourteen
+        '
+        resources.ApplyResources(Me.ColumnFourteen, "ColumnFourteen")
+        Me.ColumnFourteen.Name = "ColumnFourteen"
+        Me.ColumnFourteen.ReadOnly = True
+        '
+        'ColumnFifteen
+        '
+        resources.ApplyResources(Me.ColumnFifteen, "ColumnFifteen")
+        Me.ColumnFifteen.Name = "ColumnFifteen"
+        Me.ColumnFifteen.ReadOnly = True
+        '
+        'ColumnSixteen
+        '
+        resources.ApplyResources(Me.ColumnSixteen, "ColumnSixteen")
+        Me.ColumnSixteen.Name = "ColumnSixteen"
+        Me.ColumnSixteen.ReadOnly = True
+        '
+        'ColumnSeventeen
+        '
+        resources.ApplyResources(Me.ColumnSeventeen, "ColumnSeventeen")
+        Me.ColumnSeventeen.Name = "ColumnSeventeen"
+        Me.ColumnSeventeen.ReadOnly = True
+        '
+        'ColumnEighteen
+        '
+        resources.ApplyResources(Me.ColumnEighteen, "ColumnEighteen")
+        Me.ColumnEighteen.Name = "ColumnEighteen"
+        Me.ColumnEighteen.ReadOnly = True
+        '
+        'StatusStrip1
+        '
+        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel4, Me.lbl_num_type_sql_statut, Me.lbl_date, Me.lbl_version, Me.lbl_name_db, Me.lbl_comp_és_saison})
+        resources.ApplyResources(Me.StatusStrip1, "StatusStrip1")
+        Me.StatusStrip1.Name = "StatusStrip1"
+        '
+        'ToolStripStatusLabel4
+        '
+        Me.ToolStripStatusLabel4.Name = "ToolStripStatusLabel4"
+        resources.ApplyResources(Me.ToolStripStatusLabel4, "ToolStripStatusLabel4")
+        '
+        'lbl_num_type_sql_statut
+        '
+        Me.lbl_num_type_sql_statut.Name = "lbl_num_type_sql_statut"
+        resources.ApplyResources(Me.lbl_num_type_sql_statut, "lbl_num_type_sql_statut")
+        '
+        'lbl_date
+        '
+        Me.lbl_date.Name = "lbl_date"
+        resources.ApplyResources(Me.lbl_date, "lbl_date")
+        '
+        'lbl_version
+        '
+        Me.lbl_version.Name = "lbl_version"
+        resources.ApplyResources(Me.lbl_version, "lbl_version")
+        '
+        'lbl_name_db
+        '
+        Me.lbl_name_db.Name = "lbl_name_db"
+        resources.ApplyResources(Me.lbl_name_db, "lbl_name_db")
+        '
+        'lbl_comp_és_saison
+        '
+        Me.lbl_comp_és_saison.ForeColor = System.Drawing.Color.Red
+        Me.lbl_comp_és_saison.Name = "lbl_comp_és_saison"
+        resources.ApplyResources(Me.lbl_comp_és_saison, "lbl_comp_és_saison")
+        '
+        'ToolStrip1
+        '
+        resources.ApplyResources(Me.ToolStrip1, "ToolStrip1")
+        Me.ToolStrip1.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btn_new, Me.btn_open, Me.btn_save, Me.btn_printer, Me.ToolStripSeparator1, Me.ToolbarBtton_add_team, Me.ToolbarBtton_add_player, Me.ToolbarBtton_add_coach, Me.ToolStripSeparator2, Me.btn_manage_sponsor})
+        Me.ToolStrip1.Name = "ToolStrip1"
+        '
+        'btn_new
+        '
+        Me.btn_new.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        resources.ApplyResources(Me.btn_new, "btn_new")
+        Me.btn_new.Name = "btn_new"
+        '
+        'btn_open
+        '
+        Me.btn_open.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btn_open.Image = My.Resources.Resource_PCUP.document_open_7
+        resources.ApplyResources(Me.btn_open, "btn_open")
+        Me.btn_open.Name = "btn_open"
+        '
+        'btn_save
+        '
+        Me.btn_save.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btn_save.Image = My.Resources.Resource_PCUP.document_save_4
+        resources.ApplyResources(Me.btn_save, "btn_save")
+        Me.btn_save.Name = "btn_save"
+        '
+        'btn_printer
+        '
+        Me.btn_printer.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btn_printer.Image = My.Resources.Resource_PCUP.document_print
+        resources.ApplyResources(Me.btn_printer, "btn_printer")
+        Me.btn_printer.Name = "btn_printer"
+        '
+        'ToolStripSeparator1
+        '
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+        resources.ApplyResources(Me.ToolStripSeparator1, "ToolStripSeparator1")
+        '
+        'ToolbarBtton_add_team
+        '
+        Me.ToolbarBtton_add_team.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        resources.ApplyResources(Me.ToolbarBtton_add_team, "ToolbarBtton_add_team")
+        Me.ToolbarBtton_add_team.Name = "ToolbarBtton_add_team"
+        '
+        'ToolbarBtton_add_player
+        '
+        Me.ToolbarBtton_add_player.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        resources.ApplyResources(Me.ToolbarBtton_add_player, "ToolbarBtton_add_player")
+        Me.ToolbarBtton_add_player.Name = "ToolbarBtton_add_player"
+        '
+        'ToolbarBtton_add_coach
+        '
+        Me.ToolbarBtton_add_coach.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        resources.ApplyResources(Me.ToolbarBtton_add_coach, "ToolbarBtton_add_coach")
+        Me.ToolbarBtton_add_coach.Name = "ToolbarBtton_add_coach"
+        '
+        'ToolStripSeparator2
+        '
+        Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
+        resources.ApplyResources(Me.ToolStripSeparator2, "ToolStripSeparator2")
+        '
+        'btn_manage_sponsor
+        '
+        Me.btn_manage_sponsor.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        resources.ApplyResources(Me.btn_manage_sponsor, "btn_manage_sponsor")
+        Me.btn_manage_sponsor.Name = "btn_manage_sponsor"
+        '
+        'TabControl1
+        '
+        resources.ApplyResources(Me.TabControl1, "TabControl1")
+        Me.TabControl1.Controls.Add(Me.TabPage_Equipes_Joueurs)
+        Me.TabControl1.Controls.Add(Me.TabPage2)
+        Me.TabControl1.Controls.Add(Me.TabCoupeOption)
+        Me.TabControl1.Name = "TabControl1"
+        Me.TabControl1.SelectedIndex = 0
+        '
+        'TabPage_Equipes_Joueurs
+        '
+        Me.TabPage_Equipes_Joueurs.Controls.Add(Me.SplitContainer1)
+        resources.ApplyResources(Me.TabPage_Equipes_Joueurs, "TabPage_Equipes_Joueurs")
+        Me.TabPage_Equipes_Joueurs.Name = "TabPage_Equipes_Joueurs"
+        Me.TabPage_Equipes_Joueurs.UseVisualStyleBackColor = True
+        '
+        'TabPage2
+        '
+        Me.TabPage2.Controls.Add(Me.SplitContainer2)
+        resources.ApplyResources(Me.TabPage2, "TabPage2")
+        Me.TabPage2.Name = "TabPage2"
+        Me.TabPage2.UseVisualStyleBackColor = True
+        '
+        'TabCoupeOption
+        '
+        Me.TabCoupeOption.Controls.Add(Me.TextBox_DT)
+        Me.TabCoupeOption.Controls.Add(Me.TextBox_2)
+        Me.TabCoupeOption.Controls.Add(Me.TextBox_1)
+        Me.TabCoupeOption.Controls.Add(Me.lbl_imageCup)
+        Me.TabCoupeOption.Controls.Add(Me.dataGridView_prog)
+        Me.TabCoupeOption.Controls.Add(Me.Label16)
+        Me.TabCoupeOption.Controls.Add(Me.lbl_date_label)
+        resources.ApplyResources(Me.TabCoupeOption, "TabCoupeOption")
+        Me.TabCoupeOption.Name = "TabCoupeOption"
+        Me.TabCoupeOption.UseVisualStyleBackColor = True
+        '
+        'TextBox_DT
+        '
+        resources.ApplyResources(Me.TextBox_DT, "TextBox_DT")
+        Me.TextBox_DT.BackColor = System.Drawing.SystemColors.Window
+        Me.TextBox_DT.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.TextBox_DT.Name = "TextBox_DT"
+        Me.TextBox_DT.ReadOnly = True
+        '
+        'TextBox_2
+        '
+        resources.ApplyResources(Me.TextBox_2, "TextBox_2")
+        Me.TextBox_2.BackColor = System.Drawing.SystemColors.Window
+        Me.TextBox_2.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.TextBox_2.Name = "TextBox_2"
+        Me.TextBox_2.ReadOnly = True
+        '
+        'TextBox_1
+        '
+        resources.ApplyResources(Me.TextBox_1, "TextBox_1")
+        Me.TextBox_1.BackColor = System.Drawing.SystemColors.Window
+        Me.TextBox_1.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.TextBox_1.Name = "TextBox_1"
+        Me.TextBox_1.ReadOnly = True
+        '
+        'lbl_imageCup
+        '
+        resources.ApplyResources(Me.lbl_imageCup, "lbl_imageCup")
+        Me.lbl_imageCup.Image = My.Resources.Resource_PCUP.Podium
+        Me.lbl_imageCup.Name = "lbl_imageCup"
+        Me.lbl_imageCup.TabStop = False
+        '
+        'dataGridView_prog
+        '
+        Me.dataGridView_prog.AllowUserToAddRows = False
+        Me.dataGridView_prog.AllowUserToDeleteRows = False
+        Me.dataGridView_prog.AllowUserToResizeRows = False
+        resources.ApplyResources(Me.dataGridView_prog, "dataGridView_prog")
+        Me.dataGridView_prog.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.dataGridView_prog.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dataGridView_prog.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ColumnNineteen, Me.ColumnTwenty, Me.ResultWonColumn, Me.ResultLostColumn, Me.PointsScoredColumn, Me.PointsConcededColumn, Me.ResultDiffColumn})
+        Me.dataGridView_prog.Name = "dataGridView_prog"
+        Me.dataGridView_prog.ReadOnly = True
+        Me.dataGridView_prog.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        '
+        'ColumnNineteen
+        '
+        Me.ColumnNineteen.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.ColumnHeader
+        Me.ColumnNineteen.FillWeight = 355.33!
+        resources.ApplyResources(Me.ColumnNineteen, "ColumnNineteen")
+        Me.ColumnNineteen.Name = "ColumnNineteen"
+        Me.ColumnNineteen.ReadOnly = True
+        '
+        'ColumnTwenty
+        '
+        Me.ColumnTwenty.FillWeight = 57.44501!
+        resources.ApplyResources(Me.ColumnTwenty, "ColumnTwenty")
+        Me.ColumnTwenty.Name = "ColumnTwenty"
+        Me.ColumnTwenty.ReadOnly = True
+        '
+        'ResultWonColumn
+        '
+        Me.ResultWonColumn.FillWeight = 57.44501!
+        resources.ApplyResources(Me.ResultWonColumn, "ResultWonColumn")
+        Me.ResultWonColumn.Name = "ResultWonColumn"
+        Me.ResultWonColumn.ReadOnly = True
+        '
+        'ResultLostColumn
+        '
+        Me.ResultLostColumn.FillWeight = 57.44501!
+        resources.ApplyResources(Me.ResultLostColumn, "ResultLostColumn")
+        Me.ResultLostColumn.Name = "ResultLostColumn"
+        Me.ResultLostColumn.ReadOnly = True
+        '
+        'PointsScoredColumn
+        '
+        Me.PointsScoredColumn.FillWeight = 57.44501!
+        resources.ApplyResources(Me.PointsScoredColumn, "PointsScoredColumn")
+        Me.PointsScoredColumn.Name = "PointsScoredColumn"
+        Me.PointsScoredColumn.ReadOnly = True
+        '
+        'PointsConcededColumn
+        '
+        Me.PointsConcededColumn.FillWeight = 57.44501!
+        resources.ApplyResources(Me.PointsConcededColumn, "PointsConcededColumn")
+        Me.PointsConcededColumn.Name = "PointsConcededColumn"
+        Me.PointsConcededColumn.ReadOnly = True
+        '
+        'ResultDiffColumn
+        '
+        Me.ResultDiffColumn.FillWeight = 57.44501!
+        resources.ApplyResources(Me.ResultDiffColumn, "ResultDiffColumn")
+        Me.ResultDiffColumn.Name = "ResultDiffColumn"
+        Me.ResultDiffColumn.ReadOnly = True
+        '
+        'Label16
+        '
+        resources.ApplyResources(Me.Label16, "Label16")
+        Me.Label16.Name = "Label16"
+        '
+        'lbl_date_label
+        '
+        resources.ApplyResources(Me.lbl_date_label, "lbl_date_label")
+        Me.lbl_date_label.Name = "lbl_date_label"
+        '
+        'ImageColumnTwo
+        '
+        Me.ImageColumnTwo.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
+        resources.ApplyResources(Me.ImageColumnTwo, "ImageColumnTwo")
+        Me.ImageColumnTwo.Image = CType(resources.GetObject("ImageColumnTwo.Image"), System.Drawing.Image)
+        Me.ImageColumnTwo.Name = "ImageColumnTwo"
+        Me.ImageColumnTwo.ReadOnly = True
+        '
+        'ToolStripMenuItem1
+        '
+        Me.ToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem2, Me.OuvrirToolStripMenuItem, Me.ToolStripSeparator3, Me.EnregistrerToolStripMenuItem, Me.EnregistrerSousToolStripMenuItem, Me.ToolStripSeparator4, Me.ImprimerToolStripMenuItem, Me.ToolStripSeparator5, Me.QuitterToolStripMenuItem})
+        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
+        resources.ApplyResources(Me.ToolStripMenuItem1, "ToolStripMenuItem1")
+        '
+        'ToolStripMenuItem2
+        '
+        resources.ApplyResources(Me.ToolStripMenuItem2, "ToolStripMenuItem2")
+        Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
+        '
+        'OuvrirToolStripMenuItem
+        '
+        Me.OuvrirToolStripMenuItem.Image = My.Resources.Resource_PCUP.document_open_7
+        resources.ApplyResources(Me.OuvrirToolStripMenuItem, "OuvrirToolStripMenuItem")
+        Me.OuvrirToolStripMenuItem.Name = "OuvrirToolStripMenuItem"
+        '
+        'ToolStripSeparator3
+        '
+        Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
+        resources.ApplyResources(Me.ToolStripSeparator3, "ToolStripSeparator3")
+        '
+        'EnregistrerToolStripMenuItem
+        '
+        Me.EnregistrerToolStripMenuItem.Image = My.Resources.Resource_PCUP.document_save_4
+        resources.ApplyResources(Me.EnregistrerToolStripMenuItem, "EnregistrerToolStripMenuItem")
+        Me.EnregistrerToolStripMenuItem.Name = "EnregistrerToolStripMenuItem"
+        '
+        'EnregistrerSousToolStripMenuItem
+        '
+        Me.EnregistrerSousToolStripMenuItem.Image = My.Resources.Resource_PCUP.document_save_as_4
+        Me.EnregistrerSousToolStripMenuItem.Name = "EnregistrerSousToolStripMenuItem"
+        resources.ApplyResources(Me.EnregistrerSousToolStripMenuItem, "EnregistrerSousToolStripMenuItem")
+        '
+        'ToolStripSeparator4
+        '
+        Me.ToolStripSeparator4.Name = "ToolStripSeparator4"
+        resources.ApplyResources(Me.ToolStripSeparator4, "ToolStripSeparator4")
+        '
+        'ImprimerToolStripMenuItem
+        '
+        Me.ImprimerToolStripMenuItem.Image = My.Resources.Resource_PCUP.document_print
+        resources.ApplyResources(Me.ImprimerToolStripMenuItem, "ImprimerToolStripMenuItem")
+        Me.ImprimerToolStripMenuItem.Name = "ImprimerToolStripMenuItem"
+        '
+        'ToolStripSeparator5
+        '
+        Me.ToolStripSeparator5.Name = "ToolStripSeparator5"
+        resources.ApplyResources(Me.ToolStripSeparator5, "ToolStripSeparator5")
+        '
+        'QuitterToolStripMenuItem
+        '
+        Me.QuitterToolStripMenuItem.Image = My.Resources.Resource_PCUP.application_exit_2
+        Me.QuitterToolStripMenuItem.Name = "QuitterToolStripMenuItem"
+        resources.ApplyResources(Me.QuitterToolStripMenuItem, "QuitterToolStripMenuItem")
+        '
+        'ToolStripMenuItem8
+        '
+        Me.ToolStripMenuItem8.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem9, Me.ToolStripMenuItem10, Me.ToolStripSeparator6, Me.ToolStripMenuItem11, Me.ToolStripMenuItem12, Me.ToolStripMenuItem14, Me.ToolStripSeparator7, Me.ToolStripMenuItem15})
+        Me.ToolStripMenuItem8.Name = "ToolStripMenuItem8"
+        resources.ApplyResources(Me.ToolStripMenuItem8, "ToolStripMenuItem8")
+        '
+        'ToolStripMenuItem9
+        '
+        Me.ToolStripMenuItem9.Name = "ToolStripMenuItem9"
+        resources.ApplyResources(Me.ToolStripMenuItem9, "ToolStripMenuItem9")
+        '
+        'ToolStripMenuItem10
+        '
+        Me.ToolStripMenuItem10.Name = "ToolStripMenuItem10"
+        resources.ApplyResources(Me.ToolStripMenuItem10, "ToolStripMenuItem10")
+        '
+        'ToolStripSeparator6
+        '
+        Me.ToolStripSeparator6.Name = "ToolStripSeparator6"
+        resources.ApplyResources(Me.ToolStripSeparator6, "ToolStripSeparator6")
+        '
+        'ToolStripMenuItem11
+        '
+        resources.ApplyResources(Me.ToolStripMenuItem11, "ToolStripMenuItem11")
+        Me.ToolStripMenuItem11.Name = "ToolStripMenuItem11"
+        '
+        'ToolStripMenuItem12
+        '
+        resources.ApplyResources(Me.ToolStripMenuItem12, "ToolStripMenuItem12")
+        Me.ToolStripMenuItem12.Name = "ToolStripMenuItem12"
+        '
+        'ToolStripMenuItem14
+        '
+        resources.ApplyResources(Me.ToolStripMenuItem14, "ToolStripMenuItem14")
+        Me.ToolStripMenuItem14.Name = "ToolStripMenuItem14"
+        '
+        'ToolStripSeparator7
+        '
+        Me.ToolStripSeparator7.Name = "ToolStripSeparator7"
+        resources.ApplyResources(Me.ToolStripSeparator7, "ToolStripSeparator7")
+        '
+        'ToolStripMenuItem15
+        '
+        Me.ToolStripMenuItem15.Name = "ToolStripMenuItem15"
+        resources.ApplyResources(Me.ToolStripMenuItem15, "ToolStripMenuItem15")
+        '
+        'ToolStripMenuItem13
+        '
+        Me.ToolStripMenuItem13.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItemOne, Me.SeparatorOne, Me.MenuItemTwo, Me.MenuItemThree, Me.SeparatorThree, Me.MenuItemTen})
+        Me.ToolStripMenuItem13.Name = "ToolStripMenuItem13"
+        resources.ApplyResources(Me.ToolStripMenuItem13, "ToolStripMenuItem13")
+        '
+        'MenuItemOne
+        '
+        Me.MenuItemOne.Image = My.Resources.Resource_PCUP.configure_2
+        Me.MenuItemOne.Name = "MenuItemOne"
+        resources.ApplyResources(Me.MenuItemOne, "MenuItemOne")
+        '
+        'SeparatorOne
+        '
+        Me.SeparatorOne.Name = "SeparatorOne"
+        resources.ApplyResources(Me.SeparatorOne, "SeparatorOne")
+        '
+        'MenuItemTwo
+        '
+        Me.MenuItemTwo.Name = "MenuItemTwo"
+        resources.ApplyResources(Me.MenuItemTwo, "MenuItemTwo")
+        '
+        'MenuItemThree
+        '
+        Me.MenuItemThree.Name = "MenuItemThree"
+        resources.ApplyResources(Me.MenuItemThree, "MenuItemThree")
+        '
+        'SeparatorThree
+        '
+        Me.SeparatorThree.Name = "SeparatorThree"
+        resources.ApplyResources(Me.SeparatorThree, "SeparatorThree")
+        '
+        'MenuItemTen
+        '
+        Me.MenuItemTen.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItemThirteen, Me.MenuItemTwelve, Me.MenuItemFourteen, Me.MenuItemEleven, Me.MenuItemFifteen})
+        Me.MenuItemTen.Name = "MenuItemTen"
+        resources.ApplyResources(Me.MenuItemTen, "MenuItemTen")
+        '
+        'MenuItemThirteen
+        '
+        Me.MenuItemThirteen.Image = My.Resources.Resource_PCUP.flag_de
+        resources.ApplyResources(Me.MenuItemThirteen, "MenuItemThirteen")
+        Me.MenuItemThirteen.Name = "MenuItemThirteen"
+        '
+        'MenuItemTwelve
+        '
+        Me.MenuItemTwelve.Image = My.Resources.Resource_PCUP.flags_united_kingdom
+        resources.ApplyResources(Me.MenuItemTwelve, "MenuItemTwelve")
+        Me.MenuItemTwelve.Name = "MenuItemTwelve"
+        '
+        'MenuItemFourteen
+        '
+        Me.MenuItemFourteen.Image = My.Resources.Resource_PCUP.flag_es
+        resources.ApplyResources(Me.MenuItemFourteen, "MenuItemFourteen")
+        Me.MenuItemFourteen.Name = "MenuItemFourteen"
+        '
+        'MenuItemEleven
+        '
+        Me.MenuItemEleven.Image = My.Resources.Resource_PCUP.flags_france
+        resources.ApplyResources(Me.MenuItemEleven, "MenuItemEleven")
+        Me.MenuItemEleven.Name = "MenuItemEleven"
+        '
+        'MenuItemFifteen
+        '
+        Me.MenuItemFifteen.Image = My.Resources.Resource_PCUP.flag_it
+        resources.ApplyResources(Me.MenuItemFifteen, "MenuItemFifteen")
+        Me.MenuItemFifteen.Name = "MenuItemFifteen"
+        '
+        'MenuItemFour
+        '
+        Me.MenuItemFour.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItemFive, Me.MenuItemSix, Me.SeparatorTwo, Me.MenuItemSeven, Me.MenuItemEight, Me.MenuItemNine})
+        Me.MenuItemFour.Name = "MenuItemFour"
+        resources.ApplyResources(Me.MenuItemFour, "MenuItemFour")
+        '
+        'MenuItemFive
+        '
+        Me.MenuItemFive.Name = "MenuItemFive"
+        resources.ApplyResources(Me.MenuItemFive, "MenuItemFive")
+        '
+        'MenuItemSix
+        '
+        Me.MenuItemSix.Name = "MenuItemSix"
+        resources.ApplyResources(Me.MenuItemSix, "MenuItemSix")
+        '
+        'SeparatorTwo
+        '
+        Me.SeparatorTwo.Name = "SeparatorTwo"
+        resources.ApplyResources(Me.SeparatorTwo, "SeparatorTwo")
+        '
+        'MenuItemSeven
+        '
+        Me.MenuItemSeven.Name = "MenuItemSeven"
+        resources.ApplyResources(Me.MenuItemSeven, "MenuItemSeven")
+        '
+        'MenuItemEight
+        '
+        Me.MenuItemEight.Image = My.Resources.Resource_PCUP.mail_outbox
+        Me.MenuItemEight.Name = "MenuItemEight"
+        resources.ApplyResources(Me.MenuItemEight, "MenuItemEight")
+        '
+        'MenuItemNine
+        '
+        Me.MenuItemNine.Name = "MenuItemNine"
+        resources.ApplyResources(Me.MenuItemNine, "MenuItemNine")
+        '
+        'MainMenuStrip
+        '
+        Me.MainMenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.ToolStripMenuItem8, Me.ToolStripMenuItem13, Me.MenuItemFour})
+        resources.ApplyResources(Me.MainMenuStrip, "MainMenuStrip")
+        Me.MainMenuStrip.Name = "MainMenuStrip"
+        '
+        'ColumnOne
+        '
+        Me.ColumnOne.DataPropertyName = "id_transient"
+        resources.ApplyResources(Me.ColumnOne, "ColumnOne")
+        Me.ColumnOne.Name = "ColumnOne"
+        Me.ColumnOne.ReadOnly = True
+        '
+        'ColumnTwo
+        '
+        Me.ColumnTwo.DataPropertyName = "EQ_NUM_EQUIPE"
+        resources.ApplyResources(Me.ColumnTwo, "ColumnTwo")
+        Me.ColumnTwo.Name = "ColumnTwo"
+        Me.ColumnTwo.ReadOnly = True
+        '
+        'ColumnThree
+        '
+        Me.ColumnThree.DataPropertyName = "EQ_ALIAS_EQUIPE"
+        resources.ApplyResources(Me.ColumnThree, "ColumnThree")
+        Me.ColumnThree.Name = "ColumnThree"
+        Me.ColumnThree.ReadOnly = True
+        '
+        'ColumnFour
+        '
+        Me.ColumnFour.DataPropertyName = "EQ_ALIAS_GROUPE"
+        resources.ApplyResources(Me.ColumnFour, "ColumnFour")
+        Me.ColumnFour.Name = "ColumnFour"
+        Me.ColumnFour.ReadOnly = True
+        '
+        'ColumnFive
+        '
+        Me.ColumnFive.DataPropertyName = "EQ_NAME_CLASSE"
+        resources.ApplyResources(Me.ColumnFive, "ColumnFive")
+        Me.ColumnFive.Name = "ColumnFive"
+        Me.ColumnFive.ReadOnly = True
+        '
+        'ColumnSix
+        '
+        Me.ColumnSix.DataPropertyName = "EQ_LIC_SUM"
+        resources.ApplyResources(Me.ColumnSix, "ColumnSix")
+        Me.ColumnSix.Name = "ColumnSix"
+        Me.ColumnSix.ReadOnly = True
+        '
+        'BindingSource_Player_team
+        '
+        Me.BindingSource_Player_team.DataSource = GetType(cls_Equipe)
+        '
+        'frm_Main
+        '
+        resources.ApplyResources(Me, "$this")
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.SystemColors.Control
+        Me.Controls.Add(Me.MainMenuStrip)
+        Me.Controls.Add(Me.TabControl1)
+        Me.Controls.Add(Me.ToolStrip1)
+        Me.Controls.Add(Me.StatusStrip1)
+        Me.DoubleBuffered = True
+        MyBase.MainMenuStrip = Me.MainMenuStrip
+        Me.Name = "frm_Main"
+        Me.SplitContainer1.Panel1.ResumeLayout(False)
+        Me.SplitContainer1.Panel2.ResumeLayout(False)
+        CType(Me.SplitContainer1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.SplitContainer1.ResumeLayout(False)
+        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox2.ResumeLayout(False)
+        Me.GroupBox3.ResumeLayout(False)
+        Me.GroupBox3.PerformLayout()
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ContextMenuEquipesJoueur.ResumeLayout(False)
+        Me.SplitContainer2.Panel1.ResumeLayout(False)
+        Me.SplitContainer2.Panel2.ResumeLayout(False)
+        CType(Me.SplitContainer2, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.SplitContainer2.ResumeLayout(False)
+        Me.SplitContainer3.Panel1.ResumeLayout(False)
+        Me.SplitContainer3.Panel2.ResumeLayout(False)
+        Me.SplitContainer3.Panel2.PerformLayout()
+        CType(Me.SplitContainer3, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.SplitContainer3.ResumeLayout(False)
+        CType(Me.GridControl_match, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.MenuRVM.ResumeLayout(False)
+        CType(Me.GridControl_equipes, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.StatusStrip1.ResumeLayout(False)
+        Me.StatusStrip1.PerformLayout()
+        Me.ToolStrip1.ResumeLayout(False)
+        Me.ToolStrip1.PerformLayout()
+        Me.TabControl1.ResumeLayout(False)
+        Me.TabPage_Equipes_Joueurs.ResumeLayout(False)
+        Me.TabPage2.ResumeLayout(False)
+        Me.TabCoupeOption.ResumeLayout(False)
+        Me.TabCoupeOption.PerformLayout()
+        CType(Me.lbl_imageCup, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dataGridView_prog, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.MainMenuStrip.ResumeLayout(False)
+        Me.MainMenuStrip.PerformLayout()
+        CType(Me.BindingSource_Player_team, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+End Class
+End Namespace
