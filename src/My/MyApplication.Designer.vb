@@ -10,6 +10,11 @@ Namespace My
             Me.ShutdownStyle = Global.Microsoft.VisualBasic.ApplicationServices.ShutdownMode.AfterMainFormCloses
         End Sub
 
+        <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
+        Protected Overrides Sub OnCreateMainForm()
+            Me.MainForm = Global.Petanque_CUP.frm_Main
+        End Sub
+
     End Class
 
 End Namespace

@@ -14,6 +14,34 @@ Public Class frm_AddTeam
         AddHandler Me.OkButton.Click, AddressOf OkButton_Click
     End Sub
 
+    Private Sub AddTeam_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        NameJ1TextBox.Text = NameJ1
+        NameJ2TextBox.Text = NameJ2
+        NameJ3TextBox.Text = NameJ3
+        ClubTextBox.Text = Club
+        If frm_Main.SuggestName Then
+            Suggest(NameJ1TextBox, frm_Main.AutoCompleteSourceNoms)
+            Suggest(NameJ2TextBox, frm_Main.AutoCompleteSourceNoms)
+            Suggest(NameJ3TextBox, frm_Main.AutoCompleteSourceNoms)
+        End If
+        If frm_Main.SuggestClub Then Suggest(ClubTextBox, frm_Main.AutoCompleteSourceClubs)
+    End Sub
+
+    Private Sub Suggest(ByVal Box As TextBox, ByVal Source As AutoCompleteStringCollection)
+        Box.AutoCompleteCustomSource = Source
+        Box.AutoCompleteSource = AutoCompleteSource.CustomSource
+        Box.AutoCompleteMode = AutoCompleteMode.SuggestAppend
+    End Sub
+
+    Private Sub OkButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        NameJ1 = NameJ1TextBox.Text
+        NameJ2 = NameJ2TextBox.Text
+        NameJ3 = NameJ3TextBox.Text
+        Club = ClubTextBox.Text
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.Close()
+    End Sub
+
     Private Sub CancelButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButton.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Close()

@@ -24,24 +24,24 @@ Partial Public Class frm_Main
             ' Entry controls unlock only after the team dialog closes with OK.
             If DialogResult = Windows.Forms.DialogResult.OK Then
                 'Traitement effectué, on autorise la saisie
-                CommandNewEquipe.Enabled = True
-                CommandEdit.Enabled = True
-                CommandDelete.Enabled = True
-                CommandSearch.Enabled = True
-                BtnSearchNext.Enabled = True
-                ShowControl.Enabled = True
-                PhasesPalmAdd.Enabled = True
-                PhasesPalmEdit.Enabled = True
-                PhasesPalmDelete.Enabled = True
-                PhasesPalmReset.Enabled = True
-                PhasesPalmSave.Enabled = True
-                ScoreAdd.Enabled = True
-                ScoreEdit.Enabled = True
-                ScoreDelete.Enabled = True
+                btn_BreveEtape.Enabled = True
+                btn_SuivantEtape.Enabled = True
+                Button1.Enabled = True
+                btn_EffacerNom.Enabled = True
+                BitBtn_del_joueur.Enabled = True
+                PictureBox1.Enabled = True
+                btn_InfosEquipes.Enabled = True
+                btn_ShareNet.Enabled = True
+                ButtonOne.Enabled = True
+                Button12.Enabled = True
+                ButtonTwo.Enabled = True
+                Button11.Enabled = True
+                Button10.Enabled = True
+                GridControl_match.Enabled = True
 
                 'Sauvegarde de l'équipe en cours
                 TeamList.SaveEquipe(TypeEquipe, NomConcours, Days)
-                TeamList.FillTeamListDTG(ColEquipe, Me.DataGridViewTeam)
+                TeamList.FillTeamListDTG(ColEquipe, Me.GridControl1)
             Else : Exit Sub
             End If
         End If
@@ -87,11 +87,11 @@ Partial Public Class frm_Main
 #Region "TEAMS GRID"
     Private Sub OnSendTeamClick(ByVal sender As Object, ByVal e As System.EventArgs)
         'On prépare le FILL pour le bouton supprimer
-        BtnSenderEquipe = CommandDeleteTeam
+        BtnSenderEquipe = Button1
         ' CurrentRow is Nothing on an empty grid, so the lookup runs only when rows exist.
-        If DataGridViewTeam.Rows.Count > 0 Then
+        If GridControl1.Rows.Count > 0 Then
             'On recherche la cellule sélectionnée
-            TeamList.GetDTGEquipeSelection(DataGridViewTeam.CurrentRow.Cells(ColumnIdEquipes.Name).Value, ColEquipe, Me.DataGridViewTeam)
+            TeamList.GetDTGEquipeSelection(GridControl1.CurrentRow.Cells(ColumnOne.Name).Value, ColEquipe, Me.GridControl1)
         End If
     End Sub
 
@@ -132,19 +132,19 @@ Partial Public Class frm_Main
 
         'Join game : Your search is not understood
         'Jeu de boules :  Votre recherche n'est pas comprise
-        If Not IsNumeric(TextTeamSearch.Text) And Not (TextTeamSearch.Text = StringResolver.GetString(736856823)) Then
+        If Not IsNumeric(TextBox3.Text) And Not (TextBox3.Text = StringResolver.GetString(736856823)) Then
             MsgBox(MSGInfo, MsgBoxStyle.OkOnly)
-            TextTeamSearch.Focus()
+            TextBox3.Focus()
         Else
-            DataGridViewTeam.DataSource = Nothing
+            GridControl1.DataSource = Nothing
 
             Dim bindingsource1 As New BindingSource
-            bindingsource1.DataSource = FileHelper.GetDTGEquipeSearch(ColEquipe, Me.TextTeamSearch.Text, Me.TeamSearch.Text, Me.TextTeamSearchIdEquipe.Text)
-            DataGridViewTeam.DataSource = bindingsource1
+            bindingsource1.DataSource = FileHelper.GetDTGEquipeSearch(ColEquipe, Me.TextBox3.Text, Me.txt_NomEquipe.Text, Me.txt_PrenomEquipe.Text)
+            GridControl1.DataSource = bindingsource1
 
             ' Colours are set after binding, because the rows only exist once the new source is
             ' bound.
-            With Me.DataGridViewTeam.Rows
+            With Me.GridControl1.Rows
                 ListForeColor = 0
                 CurrentColor = Color.Green
                 For Index = 0 To .Count - 1
@@ -169,18 +169,18 @@ Partial Public Class frm_Main
         Dim CurrentColor As Color
         Dim Index As Integer
 
-        Me.DataGridViewTeam.DataSource = Nothing
+        Me.GridControl1.DataSource = Nothing
         Dim bindingsource1 As New BindingSource
         bindingsource1.DataSource = ColEquipe
-        DataGridViewTeam.DataSource = bindingsource1
+        GridControl1.DataSource = bindingsource1
         ' The search fields go back to the text the search check accepts, so a later search does
         ' not raise the message.
-        Me.TextTeamSearch.Text = StringResolver.GetString(736856823)
-        Me.TextTeamSearchIdEquipe.Text = StringResolver.GetString(736856823)
+        Me.TextBox3.Text = StringResolver.GetString(736856823)
+        Me.txt_PrenomEquipe.Text = StringResolver.GetString(736856823)
 
-        Me.TeamSearch.Text = StringResolver.GetString(736856823)
+        Me.txt_NomEquipe.Text = StringResolver.GetString(736856823)
 
-        With Me.DataGridViewTeam.Rows
+        With Me.GridControl1.Rows
             ListForeColor = 0
             CurrentColor = Color.Green
 
@@ -225,14 +225,14 @@ Partial Public Class frm_Main
                 MsgInfo = StringResolver.GetString(736856958)
         End Select
 
-        IndexLigneScoreBoxSelect = CStr(Me.DataGridView1v1.Rows(Me.DataGridView1v1.CurrentCell.RowIndex).Cells(ColumnPharse1v1.Name).Value)
+        IndexLigneScoreBoxSelect = CStr(Me.GridControl_match.Rows(Me.GridControl_match.CurrentCell.RowIndex).Cells(ColumnNine.Name).Value)
 
         ' The phase cell must contain the separator, or index 1 does not exist. The part after the
         ' first separator is the key matched against column 1.
         IndexLigneScoreBoxSelect = Split(IndexLigneScoreBoxSelect, StringResolver.GetString(736856301), -1, CompareMethod.Text)(1)
 
         'Il faut appeler le tableau MATCH pour mettre à jour la donnée
-        If Me.DataGridView1v1.CurrentCell.ColumnIndex = ColumnScore1v1.Index And TabMatch Is Nothing = False Then
+        If Me.GridControl_match.CurrentCell.ColumnIndex = ColumnSeven.Index And TabMatch Is Nothing = False Then
 
             ' Length counts every cell of the 2D array, so dividing by the 8 columns gives the row
             ' count. For example, 24 cells give rows 0 to 2.
@@ -241,43 +241,43 @@ Partial Public Class frm_Main
                 ' on screen. The loop does not stop at the first hit, so every matching row gets
                 ' the value.
                 If TabMatch(Index, 1) = IndexLigneScoreBoxSelect And TabMatch(Index, 0) = TourAffich.ToString Then
-                    TabMatch(Index, 5) = CStr(DataGridView1v1.CurrentCell.Value)
+                    TabMatch(Index, 5) = CStr(GridControl_match.CurrentCell.Value)
                 End If
             Next
 
             ' Rencontre has 5 columns, so for example 15 cells give rows 0 to 2.
             For Index = 0 To Rencontre.Length / 5 - 1
                 If Rencontre(Index, 1) = IndexLigneScoreBoxSelect And Rencontre(Index, 0) = TourAffich.ToString Then
-                    Rencontre(Index, 3) = CStr(DataGridView1v1.CurrentCell.Value)
+                    Rencontre(Index, 3) = CStr(GridControl_match.CurrentCell.Value)
                 End If
             Next
 
-        ElseIf Me.DataGridView1v1.CurrentCell.ColumnIndex = ColumnScoreAdv1v1.Index And TabMatch Is Nothing = False Then
+        ElseIf Me.GridControl_match.CurrentCell.ColumnIndex = ColumnEight.Index And TabMatch Is Nothing = False Then
 
             For Index = 0 To TabMatch.Length / 8 - 1
                 If TabMatch(Index, 1) = IndexLigneScoreBoxSelect And TabMatch(Index, 0) = TourAffich.ToString Then
-                    TabMatch(Index, 6) = CStr(DataGridView1v1.CurrentCell.Value)
+                    TabMatch(Index, 6) = CStr(GridControl_match.CurrentCell.Value)
                 End If
             Next
 
             For Index = 0 To Rencontre.Length / 5 - 1
                 If Rencontre(Index, 1) = IndexLigneScoreBoxSelect And Rencontre(Index, 0) = TourAffich.ToString Then
-                    Rencontre(Index, 4) = CStr(DataGridView1v1.CurrentCell.Value)
+                    Rencontre(Index, 4) = CStr(GridControl_match.CurrentCell.Value)
                 End If
             Next
 
-        ElseIf Me.DataGridView1v1.CurrentCell.ColumnIndex = ColumnTerrain1v1.Index And TabMatch Is Nothing = False Then
+        ElseIf Me.GridControl_match.CurrentCell.ColumnIndex = CheckBoxColumnTwo.Index And TabMatch Is Nothing = False Then
 
             ' Only TabMatch takes the pitch value.
             For Index = 0 To TabMatch.Length / 8 - 1
                 If TabMatch(Index, 1) = IndexLigneScoreBoxSelect And TabMatch(Index, 0) = TourAffich.ToString Then
-                    TabMatch(Index, 7) = CStr(DataGridView1v1.CurrentCell.Value)
+                    TabMatch(Index, 7) = CStr(GridControl_match.CurrentCell.Value)
                 End If
             Next
 
-        ElseIf Me.DataGridView1v1.CurrentCell.ColumnIndex = ColumnPointsT1.Index Or Me.DataGridView1v1.CurrentCell.ColumnIndex = ColumnPointsT2.Index Then
+        ElseIf Me.GridControl_match.CurrentCell.ColumnIndex = ColumnTen.Index Or Me.GridControl_match.CurrentCell.ColumnIndex = ColumnEleven.Index Then
 
-            CasesSelectRenc = Me.DataGridView1v1.CurrentCell
+            CasesSelectRenc = Me.GridControl_match.CurrentCell
             MatchCell = True
             ' A numeric entry, or the same text the search boxes reset to, is accepted. Anything
             ' else shows the message and turns the cell red.
@@ -289,14 +289,14 @@ Partial Public Class frm_Main
             End If
 
             ' Next round follows only the grid-wide check in CheckMatchGrid.
-            If TeamList.CheckMatchGrid(Me.DataGridView1v1, Me.DataGridViewClassement) = False Then
+            If TeamList.CheckMatchGrid(Me.GridControl_match, Me.GridControl_equipes) = False Then
                 MatchCell = False
             End If
 
             If MatchCell Then
-                CommandNextTour.Enabled = True
+                Button11.Enabled = True
             Else
-                CommandNextTour.Enabled = False
+                Button11.Enabled = False
             End If
 
         End If
@@ -308,13 +308,13 @@ Partial Public Class frm_Main
         ' Round 1 is the floor, so nothing happens there.
         If TourAffich > 1 Then
             TourAffich = TourAffich - 1
-            ResultTour = Split(CStr(TeamList.DisplayTour(TourAffich, Rencontre, TabClassement, TabMatch, Me.DataGridView1v1, Me.DataGridViewClassement)), StringResolver.GetString(736856613), -1, CompareMethod.Text)
-            LabelTour.Text = StringResolver.GetString(736856904) & TourAffich
+            ResultTour = Split(CStr(TeamList.DisplayTour(TourAffich, Rencontre, TabClassement, TabMatch, Me.GridControl_match, Me.GridControl_equipes)), StringResolver.GetString(736856613), -1, CompareMethod.Text)
+            Label17.Text = StringResolver.GetString(736856904) & TourAffich
             ' Points are locked while a past round is shown. Next is enabled because a later round
             ' exists.
-            ColumnPointsT1.ReadOnly = True
-            ColumnPointsT2.ReadOnly = True
-            CommandNextTour.Enabled = True
+            ColumnTen.ReadOnly = True
+            ColumnEleven.ReadOnly = True
+            Button11.Enabled = True
         End If
     End Sub
 

@@ -16,8 +16,8 @@ Partial Public Class frm_Main
         ' Get Code equipe
         If e.ColumnIndex >= 0 And e.RowIndex >= 0 Then
             ' Header cells have index -1, so the guard keeps them out. The team code comes from
-            ' the GetColumnTwenty cell of the hovered row.
-            CodeEquipe = CInt(grd_Resultat.Rows(e.RowIndex).Cells(GetColumnTwenty.Name).Value)
+            ' the ColumnTwenty cell of the hovered row.
+            CodeEquipe = CInt(dataGridView_prog.Rows(e.RowIndex).Cells(ColumnTwenty.Name).Value)
 
         End If
 
@@ -45,7 +45,7 @@ Partial Public Class frm_Main
             Next
 
 
-            grd_Resultat.Rows(e.RowIndex).Cells(e.ColumnIndex).ToolTipText = str_Ctx
+            dataGridView_prog.Rows(e.RowIndex).Cells(e.ColumnIndex).ToolTipText = str_Ctx
 
         End If
 
@@ -132,8 +132,8 @@ Partial Public Class frm_Main
         Dim checkvalue As Boolean
 
         ' The team is taken from the row holding the current cell, not from e.RowIndex.
-        CodeEquipe = CInt(grd_Equipe.Rows(grd_Equipe.CurrentCell.RowIndex).Cells(GetColumnTwo.Name).Value)
-        CellChecked = CType(grd_Equipe.CurrentRow.Cells(GetCheckBoxColumnOne.Name), DataGridViewCheckBoxCell)
+        CodeEquipe = CInt(GridControl1.Rows(GridControl1.CurrentCell.RowIndex).Cells(ColumnTwo.Name).Value)
+        CellChecked = CType(GridControl1.CurrentRow.Cells(CheckBoxColumnOne.Name), DataGridViewCheckBoxCell)
 
         For Each OBjEquipe In ColEquipe
             If OBjEquipe.Equipe = CodeEquipe Then
@@ -208,7 +208,7 @@ Partial Public Class frm_Main
 
             ' Rows are addressed by CmptI below, so the grid must start empty for Rows(CmptI) to
             ' be the row just added.
-            grd_RencMatch.Rows.Clear()
+            GridControl_match.Rows.Clear()
 
             Nom_1 = StringResolver.GetString(736856823)
             Nom_2 = StringResolver.GetString(736856823)
@@ -277,15 +277,15 @@ Partial Public Class frm_Main
                 Next
 
                 ' Remplissage de la dataGrid
-                grd_RencMatch.Rows.Add()
+                GridControl_match.Rows.Add()
 
 
-                grd_RencMatch.Rows(CmptI).Cells(GetColumnNine.Name).Value = NoMatch & ResTournoi(CmptI, 1) & StringResolver.GetString(736856297) & Nom_1
-                grd_RencMatch.Rows(CmptI).Cells(GetColumnTwelve.Name).Value = NoMatch & ResTournoi(CmptI, 2) & StringResolver.GetString(736856297) & Nom_2
+                GridControl_match.Rows(CmptI).Cells(ColumnNine.Name).Value = NoMatch & ResTournoi(CmptI, 1) & StringResolver.GetString(736856297) & Nom_1
+                GridControl_match.Rows(CmptI).Cells(ColumnTwelve.Name).Value = NoMatch & ResTournoi(CmptI, 2) & StringResolver.GetString(736856297) & Nom_2
                 ' Columns 3 and 4 of ResTournoi are shown as they are, and column 0 supplies the
                 ' round number read below.
-                grd_RencMatch.Rows(CmptI).Cells(GetColumnSeven.Name).Value = ResTournoi(CmptI, 3)
-                grd_RencMatch.Rows(CmptI).Cells(GetColumnEight.Name).Value = ResTournoi(CmptI, 4)
+                GridControl_match.Rows(CmptI).Cells(ColumnSeven.Name).Value = ResTournoi(CmptI, 3)
+                GridControl_match.Rows(CmptI).Cells(ColumnEight.Name).Value = ResTournoi(CmptI, 4)
 
                 ' correction puesdo variable du debut d'article pour incrémentation.
                 TourActuel = CInt(ResTournoi(CmptI, 0))
@@ -293,7 +293,7 @@ Partial Public Class frm_Main
                 ' and compute the following round.
                 TourAffich = TourActuel
                 ' Affichage Entete
-                lbl_Tour.Text = NoTour & CStr(TourActuel)
+                Label17.Text = NoTour & CStr(TourActuel)
 
                 'Affiche le dernier match
 
@@ -317,7 +317,7 @@ Partial Public Class frm_Main
             Next
 
             ' Autofit de la dataGrid
-            TeamList.AutoFitGridColumnWidth(grd_RencMatch, pnl_RencMatch)
+            TeamList.AutoFitGridColumnWidth(GridControl_match, SplitContainer3.Panel1)
 
         Else
 
@@ -334,14 +334,14 @@ Partial Public Class frm_Main
         Dim CheckColumn As DataGridViewCheckBoxColumn = New DataGridViewCheckBoxColumn()
         Dim TheGrid As DataGridView = New DataGridView()
 
-        ' On tb_pg_Insc the check column of grd_Equipe is used, and on tb_pg_Parr
-        ' GetCheckBoxColumnTwo of grd_RencMatch is used.
-        If tbCt_Equipe.SelectedTab Is tb_pg_Insc Then
-            CheckColumn = GetCheckBoxColumnOne
-            TheGrid = grd_Equipe
-        ElseIf tbCt_Equipe.SelectedTab Is tb_pg_Parr Then
-            CheckColumn = GetCheckBoxColumnTwo
-            TheGrid = grd_RencMatch
+        ' On TabPage_Equipes_Joueurs the check column of GridControl1 is used, and on TabPage2
+        ' CheckBoxColumnTwo of GridControl_match is used.
+        If TabControl1.SelectedTab Is TabPage_Equipes_Joueurs Then
+            CheckColumn = CheckBoxColumnOne
+            TheGrid = GridControl1
+        ElseIf TabControl1.SelectedTab Is TabPage2 Then
+            CheckColumn = CheckBoxColumnTwo
+            TheGrid = GridControl_match
         Else
             ' Any other tab sets both to Nothing, so the loop below is skipped.
             CheckColumn = Nothing
@@ -363,12 +363,12 @@ Partial Public Class frm_Main
         Dim CheckColumn As DataGridViewCheckBoxColumn = New DataGridViewCheckBoxColumn()
         Dim TheGrid As DataGridView = New DataGridView()
 
-        If tbCt_Equipe.SelectedTab Is tb_pg_Insc Then
-            CheckColumn = GetCheckBoxColumnOne
-            TheGrid = grd_Equipe
-        ElseIf tbCt_Equipe.SelectedTab Is tb_pg_Parr Then
-            CheckColumn = GetCheckBoxColumnTwo
-            TheGrid = grd_RencMatch
+        If TabControl1.SelectedTab Is TabPage_Equipes_Joueurs Then
+            CheckColumn = CheckBoxColumnOne
+            TheGrid = GridControl1
+        ElseIf TabControl1.SelectedTab Is TabPage2 Then
+            CheckColumn = CheckBoxColumnTwo
+            TheGrid = GridControl_match
         Else
             CheckColumn = Nothing
             TheGrid = Nothing

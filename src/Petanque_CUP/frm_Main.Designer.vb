@@ -338,11 +338,11 @@ Partial Class frm_Main
         '
         Me.CheckBoxColumnOne.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
         Me.CheckBoxColumnOne.ContextMenuStrip = Me.ContextMenuEquipesJoueur
-        Me.CheckBoxColumnOne.DataPropertyName = "checked_joueur"
-        Me.CheckBoxColumnOne.FalseValue = "Non"
+        Me.CheckBoxColumnOne.DataPropertyName = "PaieInscription"
+        Me.CheckBoxColumnOne.FalseValue = "False"
         resources.ApplyResources(Me.CheckBoxColumnOne, "CheckBoxColumnOne")
         Me.CheckBoxColumnOne.Name = "CheckBoxColumnOne"
-        Me.CheckBoxColumnOne.TrueValue = "Oui"
+        Me.CheckBoxColumnOne.TrueValue = "True"
         '
         'ContextMenuEquipesJoueur
         '
@@ -1016,42 +1016,42 @@ Partial Class frm_Main
         '
         'ColumnOne
         '
-        Me.ColumnOne.DataPropertyName = "id_transient"
+        Me.ColumnOne.DataPropertyName = "Id"
         resources.ApplyResources(Me.ColumnOne, "ColumnOne")
         Me.ColumnOne.Name = "ColumnOne"
         Me.ColumnOne.ReadOnly = True
         '
         'ColumnTwo
         '
-        Me.ColumnTwo.DataPropertyName = "EQ_NUM_EQUIPE"
+        Me.ColumnTwo.DataPropertyName = "Equipe"
         resources.ApplyResources(Me.ColumnTwo, "ColumnTwo")
         Me.ColumnTwo.Name = "ColumnTwo"
         Me.ColumnTwo.ReadOnly = True
         '
         'ColumnThree
         '
-        Me.ColumnThree.DataPropertyName = "EQ_ALIAS_EQUIPE"
+        Me.ColumnThree.DataPropertyName = "Club"
         resources.ApplyResources(Me.ColumnThree, "ColumnThree")
         Me.ColumnThree.Name = "ColumnThree"
         Me.ColumnThree.ReadOnly = True
         '
         'ColumnFour
         '
-        Me.ColumnFour.DataPropertyName = "EQ_ALIAS_GROUPE"
+        Me.ColumnFour.DataPropertyName = "Nom_1"
         resources.ApplyResources(Me.ColumnFour, "ColumnFour")
         Me.ColumnFour.Name = "ColumnFour"
         Me.ColumnFour.ReadOnly = True
         '
         'ColumnFive
         '
-        Me.ColumnFive.DataPropertyName = "EQ_NAME_CLASSE"
+        Me.ColumnFive.DataPropertyName = "Nom_2"
         resources.ApplyResources(Me.ColumnFive, "ColumnFive")
         Me.ColumnFive.Name = "ColumnFive"
         Me.ColumnFive.ReadOnly = True
         '
         'ColumnSix
         '
-        Me.ColumnSix.DataPropertyName = "EQ_LIC_SUM"
+        Me.ColumnSix.DataPropertyName = "Nom_3"
         resources.ApplyResources(Me.ColumnSix, "ColumnSix")
         Me.ColumnSix.Name = "ColumnSix"
         Me.ColumnSix.ReadOnly = True
@@ -1112,5 +1112,114 @@ Partial Class frm_Main
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents btn_ShareNet As System.Windows.Forms.Button
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonOne As System.Windows.Forms.Button
+    Friend WithEvents ButtonTwo As System.Windows.Forms.Button
+    Friend WithEvents btn_InfosEquipes As System.Windows.Forms.Button
+    Friend WithEvents btn_BreveEtape As System.Windows.Forms.Button
+    Friend WithEvents btn_SuivantEtape As System.Windows.Forms.Button
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents btn_EffacerNom As System.Windows.Forms.Button
+    Friend WithEvents BitBtn_del_joueur As System.Windows.Forms.Button
+    Friend WithEvents txt_PrenomEquipe As System.Windows.Forms.TextBox
+    Friend WithEvents txt_NomEquipe As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents GridControl1 As System.Windows.Forms.DataGridView
+    Friend WithEvents CheckBoxColumnOne As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents ContextMenuEquipesJoueur As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents CopierLaVueToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GridControl_match As System.Windows.Forms.DataGridView
+    Friend WithEvents CheckBoxColumnTwo As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents ColumnSeven As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColumnEight As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColumnNine As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColumnTen As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ImageColumnOne As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents ColumnEleven As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColumnTwelve As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents MenuRVM As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents RafraichirLaVueToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Button12 As System.Windows.Forms.Button
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents Button11 As System.Windows.Forms.Button
+    Friend WithEvents GridControl_equipes As System.Windows.Forms.DataGridView
+    Friend WithEvents ColumnThirteen As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColumnFourteen As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColumnFifteen As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColumnSixteen As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColumnSeventeen As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColumnEighteen As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ToolStripStatusLabel4 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lbl_num_type_sql_statut As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lbl_date As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lbl_version As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lbl_name_db As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lbl_comp_és_saison As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents btn_new As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btn_open As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btn_save As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btn_printer As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolbarBtton_add_team As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolbarBtton_add_player As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolbarBtton_add_coach As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btn_manage_sponsor As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TabPage_Equipes_Joueurs As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents TabCoupeOption As System.Windows.Forms.TabPage
+    Friend WithEvents TextBox_DT As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_1 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_imageCup As System.Windows.Forms.PictureBox
+    Friend WithEvents dataGridView_prog As System.Windows.Forms.DataGridView
+    Friend WithEvents ColumnNineteen As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColumnTwenty As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ResultWonColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ResultLostColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PointsScoredColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PointsConcededColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ResultDiffColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents lbl_date_label As System.Windows.Forms.Label
+    Friend WithEvents ImageColumnTwo As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem14 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem15 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem13 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemOne As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeparatorOne As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemTwo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemThree As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeparatorThree As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemTen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemThirteen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemTwelve As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemFourteen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemEleven As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemFifteen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemFour As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemFive As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemSix As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeparatorTwo As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItemSeven As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemEight As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemNine As System.Windows.Forms.ToolStripMenuItem
+    Friend Shadows WithEvents MainMenuStrip As System.Windows.Forms.MenuStrip
+    Friend WithEvents ColumnOne As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColumnTwo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColumnThree As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColumnFour As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColumnFive As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColumnSix As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents BindingSource_Player_team As System.Windows.Forms.BindingSource
 End Class
 End Namespace

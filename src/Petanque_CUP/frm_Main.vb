@@ -1,3 +1,5 @@
+Imports App.StringTables
+
 Namespace Petanque_CUP
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frm_Main
@@ -80,7 +82,7 @@ Partial Public Class frm_Main
     Friend WithEvents label4 As System.Windows.Forms.Label
     Friend WithEvents dataGridViewResultatClassemnt As System.Windows.Forms.DataGridView
     Friend WithEvents buttonJoueursListeArbTerr As System.Windows.Forms.Button
-    Friend WithEvents pictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents pictureBox1 As System.Windows.Forms.Button
     Friend WithEvents textBoxResult3 As System.Windows.Forms.TextBox
     Friend WithEvents textBoxResult1 As System.Windows.Forms.TextBox
     Friend WithEvents textBoxResult2 As System.Windows.Forms.TextBox
@@ -230,6 +232,167 @@ Partial Public Class frm_Main
 
     'langage de l'interface utilisateur
     Public LangageUI As String
+
+    Public Sub New()
+        InitializeComponent()
+        AddHandler Me.Load, AddressOf OnHostEventRaised
+        AddHandler Me.FormClosing, AddressOf OnFormClosing
+        AddHandler btn_new.Click, AddressOf OnStartClick
+        AddHandler ToolStripMenuItem2.Click, AddressOf StartTournament
+        AddHandler btn_open.Click, AddressOf OnOpenClick
+        AddHandler OuvrirToolStripMenuItem.Click, AddressOf OnOpenPcupClick
+        AddHandler btn_save.Click, AddressOf OnSaveClick
+        AddHandler EnregistrerToolStripMenuItem.Click, AddressOf OnSaveClick
+        AddHandler btn_printer.Click, AddressOf OnPrintClick
+        AddHandler ImprimerToolStripMenuItem.Click, AddressOf OnPrintClick
+        AddHandler ButtonTwo.Click, AddressOf OnDataCloseClick
+        AddHandler QuitterToolStripMenuItem.Click, AddressOf OnExitClick
+        AddHandler btn_BreveEtape.Click, AddressOf OnAddTeamClick
+        AddHandler btn_SuivantEtape.Click, AddressOf OnTeamGridClick
+        AddHandler GridControl1.DoubleClick, AddressOf OnTeamGridClick
+        AddHandler Button1.Click, AddressOf OnSendTeamClick
+        AddHandler btn_EffacerNom.Click, AddressOf ApplyUiLanguage
+        AddHandler BitBtn_del_joueur.Click, AddressOf ResetTeamGrid
+        AddHandler GridControl1.CurrentCellDirtyStateChanged, AddressOf OnTeamCellDirty
+        AddHandler GridControl1.CellValueChanged, AddressOf ToggleTeamPayment
+        AddHandler CopierToolStripMenuItem.Click, AddressOf CheckAllPayments
+        AddHandler CopierLaVueToolStripMenuItem.Click, AddressOf UncheckAllPayments
+        AddHandler PictureBox1.Click, AddressOf OnLabelsClick
+        AddHandler Button11.Click, AddressOf RefreshMatchGrid
+        AddHandler Button10.Click, AddressOf OnPreviousRoundClick
+        AddHandler Button12.Click, AddressOf ResetTournament
+        AddHandler GridControl_match.CellEndEdit, AddressOf OnMatchCellClick
+        AddHandler RafraichirLaVueToolStripMenuItem.Click, AddressOf OnRefreshTeamsClick
+        AddHandler dataGridView_prog.CellMouseEnter, AddressOf ShowTeamToolTip
+        AddHandler btn_manage_sponsor.Click, AddressOf ConfirmAndOpenLink
+        AddHandler MenuItemNine.Click, AddressOf OnConfirmLinkClick
+        AddHandler MenuItemOne.Click, Sub() EditFile(OptionsFConfig_path, False)
+        AddHandler MenuItemTwo.Click, Sub() EditFile(pcupFile, True)
+        AddHandler MenuItemThree.Click, Sub() EditFile(AutoComplete_FConfig_path, False)
+        AddHandler MenuItemEleven.Click, AddressOf SelectModePoule
+        AddHandler MenuItemTwelve.Click, AddressOf SelectModeRound
+        AddHandler MenuItemThirteen.Click, AddressOf SelectModeLadder
+        AddHandler MenuItemFourteen.Click, AddressOf SelectModeElimination
+        AddHandler MenuItemFifteen.Click, AddressOf SelectModeFinal
+    End Sub
+
+    ' Prépare le formulaire au chargement : collections, dossier temporaire, options, auto-complétion
+    Private Sub HandleHostEvent(ByVal sender As Object, ByVal e As System.EventArgs)
+        ColEquipe = New Collection
+        ListeArbitre = New Collection
+        ListeTerrain = New Collection
+        TEMPFolder = Path.Combine(Path.GetTempPath(), "Petanque_CUP")
+        Directory.CreateDirectory(TEMPFolder)
+        OptionsFConfig_path = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Options.cfg")
+        AutoComplete_FConfig_path = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "AutoComplete.cfg")
+
+        If OptionsFileExists() Then
+            LangageUI = ReadOptionValue("LangageUI")
+            SuggestName = ReadOptionValue("SuggestName") = "True"
+            SuggestClub = ReadOptionValue("SuggestClub") = "True"
+            SuggestArbitreTerrain = ReadOptionValue("SuggestArbitreTerrain") = "True"
+            For Each Arbitre As String In Split(ReadOptionValue("Arbitres"), ",")
+                If Arbitre <> "" Then ListeArbitre.Add(Arbitre)
+            Next
+            For Each Terrain As String In Split(ReadOptionValue("Terrains"), ",")
+                If Terrain <> "" Then ListeTerrain.Add(Terrain)
+            Next
+        End If
+        AutoCompleteSourceNoms = New AutoCompleteStringCollection
+        If AutoCompleteFileExists() Then AutoCompleteSourceClubs = LoadAutoCompleteList("Club")
+
+        TextBox3.Text = StringResolver.GetString(736856823)
+        txt_NomEquipe.Text = StringResolver.GetString(736856823)
+        txt_PrenomEquipe.Text = StringResolver.GetString(736856823)
+        TeamList.SQL_Reload_Equipe(ColEquipe, GridControl1)
+    End Sub
+
+    ' Modifie l'équipe de la ligne courante
+    Private Sub SelectTeamRow(ByVal sender As Object, ByVal e As System.EventArgs)
+        If GridControl1.CurrentRow Is Nothing Then Exit Sub
+        Dim Equipe As cls_Equipe = ColEquipe(CStr(GridControl1.CurrentRow.Cells(ColumnOne.Name).Value))
+        Dim Dialog As New frm_AddTeam
+        Dialog.NameJ1 = Equipe.Nom_1
+        Dialog.NameJ2 = Equipe.Nom_2
+        Dialog.NameJ3 = Equipe.Nom_3
+        Dialog.Club = Equipe.Club
+        Dialog.LicenceJ1TextBox.Text = Equipe.Lic_1
+        Dialog.LicenceJ2TextBox.Text = Equipe.Lic_2
+        Dialog.LicenceJ3TextBox.Text = Equipe.Lic_3
+        If Dialog.ShowDialog() = DialogResult.OK Then
+            Equipe.Nom_1 = Dialog.NameJ1
+            Equipe.Nom_2 = Dialog.NameJ2
+            Equipe.Nom_3 = Dialog.NameJ3
+            Equipe.Club = Dialog.Club
+            Equipe.Lic_1 = Dialog.LicenceJ1TextBox.Text
+            Equipe.Lic_2 = Dialog.LicenceJ2TextBox.Text
+            Equipe.Lic_3 = Dialog.LicenceJ3TextBox.Text
+            TeamList.SQL_Reload_Equipe(ColEquipe, GridControl1)
+        End If
+    End Sub
+
+    Private Sub OnAddTeamClick(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim Dialog As New frm_AddTeam
+        If Dialog.ShowDialog() = DialogResult.OK Then
+            TeamList.AddTeam(0, Dialog.NameJ1, Dialog.NameJ2, Dialog.NameJ3, Dialog.Club, Dialog.LicenceJ1TextBox.Text, Dialog.LicenceJ2TextBox.Text, Dialog.LicenceJ3TextBox.Text, False, ColEquipe, GridControl1, BindingSource_Player_team)
+            AutoCompleteSourceNoms.AddRange({Dialog.NameJ1, Dialog.NameJ2, Dialog.NameJ3})
+        End If
+    End Sub
+
+    Private Sub OnTeamCellDirty(ByVal sender As Object, ByVal e As System.EventArgs)
+        If GridControl1.IsCurrentCellDirty Then GridControl1.CommitEdit(DataGridViewDataErrorContexts.Commit)
+    End Sub
+
+    Private Sub OnSaveClick(ByVal sender As Object, ByVal e As System.EventArgs)
+        TeamList.SaveEquipe(TypeEquipe, NomConcours, Days)
+    End Sub
+
+    ' Le tour affiché, en page HTML dans le dossier temporaire
+    Private Sub OnPrintClick(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim Page As New System.Text.StringBuilder("<html><head><meta charset=""utf-8""></head><body><h1>" & Html(NomConcours) & "</h1><h2>Tour " & TourAffich & "</h2><table border=""1""><tr>")
+        For Each Column As DataGridViewColumn In GridControl_match.Columns
+            If Not TypeOf Column Is DataGridViewImageColumn Then Page.Append("<th>" & Html(Column.HeaderText) & "</th>")
+        Next
+        For Each Row As DataGridViewRow In GridControl_match.Rows
+            Page.Append("</tr><tr>")
+            For Each Cell As DataGridViewCell In Row.Cells
+                If Not TypeOf Cell Is DataGridViewImageCell Then Page.Append("<td>" & Html(CStr(Cell.Value)) & "</td>")
+            Next
+        Next
+        Dim FileName As String = Path.Combine(TEMPFolder, "Tour_" & TourAffich & ".html")
+        File.WriteAllText(FileName, Page.ToString() & "</tr></table></body></html>")
+        Dim Viewer As New frm_HTML_Viewer
+        Viewer.ShowTour(FileName)
+    End Sub
+
+    ' Les étiquettes des joueurs, une page HTML par équipe dans le dossier temporaire
+    Private Sub OnLabelsClick(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim Pages As New List(Of String)
+        For Each Equipe As cls_Equipe In ColEquipe
+            Dim Page As New System.Text.StringBuilder("<html><head><meta charset=""utf-8""></head><body>")
+            For Each Joueur As String() In {({Equipe.Nom_1, Equipe.Lic_1}), ({Equipe.Nom_2, Equipe.Lic_2}), ({Equipe.Nom_3, Equipe.Lic_3})}
+                If Joueur(0) <> "" Then Page.Append("<p style=""border:1px solid black;padding:8px""><b>" & Html(Joueur(0)) & "</b><br>Licence " & Html(Joueur(1)) & "<br>Équipe " & Equipe.Equipe & " - " & Html(Equipe.Club) & "<br>" & Html(NomConcours) & "</p>")
+            Next
+            Dim FileName As String = Path.Combine(TEMPFolder, "Etiquettes_" & Equipe.Equipe & ".html")
+            File.WriteAllText(FileName, Page.ToString() & "</body></html>")
+            Pages.Add(FileName)
+        Next
+        If Pages.Count > 0 Then
+            Dim Viewer As New frm_HTML_Viewer
+            Viewer.ShowEtiquettesJoueurs(Pages.ToArray())
+        End If
+    End Sub
+
+    Private Function Html(ByVal Text As String) As String
+        Return System.Net.WebUtility.HtmlEncode(Text)
+    End Function
+
+    Private Sub EditFile(ByVal FileName As String, ByVal Crypt As Boolean)
+        If File.Exists(FileName) Then
+            Dim Editor As New frm_TextEdit
+            Editor.TextEdit_Show(FileName, Crypt)
+        End If
+    End Sub
 
 End Class
 End Namespace

@@ -12,7 +12,7 @@ Partial Module TeamList
         End If
         Dim Higher_Seed As Integer = 1
         If Coll.Count > 0 Then
-            Higher_Seed = Coll.Item(Coll.Count).Seed + 1
+            Higher_Seed = Coll.Item(Coll.Count).Equipe + 1
         End If
 
         NewEquipe = New Petanque_CUP.cls_Equipe(Higher_ID, Higher_Seed, Nom, Personnes, Club, Pays, Ville, Province, EmailG, IsVeteran)
