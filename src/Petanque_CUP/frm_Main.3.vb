@@ -218,11 +218,10 @@ Partial Public Class frm_Main
             Dim ResTournoi As String(,) = CType(TeamList.fct_Tournois(ColEquipe, Rencontre, TabMatch, TourActuel, ListeArbitre, ListeTerrain), String(,))
 
             ' Rencontre has five columns, so Length / 5 is its row count, and NbMatch keeps that
-            ' many rows minus half the team count. The division is floating point and CInt rounds
-            ' halves to even, so 10 rows and 7 teams give 10 - 3.5 = 6.5, which becomes 6.
+            ' many rows minus the rows that fct_Tournois appended for this round.
             Dim NbMatch As Integer
             ' recup nombre de match du tour
-            NbMatch = CInt(Rencontre.Length / 5 - ColEquipe.Count / 2)
+            NbMatch = CInt(Rencontre.Length / 5 - ResTournoi.Length / 5)
 
             ' récup derniers match
             Dim DerniersMatchs As String(,) = New String(NbMatch, 4) {}
@@ -351,7 +350,7 @@ Partial Public Class frm_Main
         If Not CheckColumn Is Nothing And Not TheGrid Is Nothing Then
 
             For Each Row As DataGridViewRow In TheGrid.Rows
-                Row.Cells(CheckColumn.Name).Value = True
+                Row.Cells(CheckColumn.Name).Value = CheckColumn.TrueValue
             Next
 
         End If
@@ -377,7 +376,7 @@ Partial Public Class frm_Main
         If Not CheckColumn Is Nothing And Not TheGrid Is Nothing Then
 
             For Each Row As DataGridViewRow In TheGrid.Rows
-                Row.Cells(CheckColumn.Name).Value = False
+                Row.Cells(CheckColumn.Name).Value = CheckColumn.FalseValue
             Next
 
         End If

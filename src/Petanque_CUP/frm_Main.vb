@@ -253,8 +253,7 @@ Partial Public Class frm_Main
         AddHandler Button1.Click, AddressOf OnSendTeamClick
         AddHandler btn_EffacerNom.Click, AddressOf ApplyUiLanguage
         AddHandler BitBtn_del_joueur.Click, AddressOf ResetTeamGrid
-        AddHandler GridControl1.CurrentCellDirtyStateChanged, AddressOf OnTeamCellDirty
-        AddHandler GridControl1.CellValueChanged, AddressOf ToggleTeamPayment
+        AddHandler GridControl1.CellContentClick, AddressOf OnFeeClick
         AddHandler CopierToolStripMenuItem.Click, AddressOf CheckAllPayments
         AddHandler CopierLaVueToolStripMenuItem.Click, AddressOf UncheckAllPayments
         AddHandler PictureBox1.Click, AddressOf OnLabelsClick
@@ -339,8 +338,14 @@ Partial Public Class frm_Main
         End If
     End Sub
 
-    Private Sub OnTeamCellDirty(ByVal sender As Object, ByVal e As System.EventArgs)
-        If GridControl1.IsCurrentCellDirty Then GridControl1.CommitEdit(DataGridViewDataErrorContexts.Commit)
+    ' Une case de paiement cochée est validée aussitôt, puis reportée sur l'équipe
+    Private Sub OnFeeClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
+        If e.ColumnIndex = CheckBoxColumnOne.Index And e.RowIndex >= 0 Then
+            Dim Checked As Boolean = CBool(CType(GridControl1.CurrentCell, IDataGridViewEditingCell).EditingCellFormattedValue)
+            GridControl1.CancelEdit()
+            GridControl1.CurrentCell.Value = If(Checked, CheckBoxColumnOne.TrueValue, CheckBoxColumnOne.FalseValue)
+            ToggleTeamPayment(sender, e)
+        End If
     End Sub
 
     Private Sub OnSaveClick(ByVal sender As Object, ByVal e As System.EventArgs)
