@@ -73,7 +73,7 @@ Module Ui
     ' Chooses this file in an open or save dialog
     Function Choose(ByVal FileName As String) As Action(Of Form)
         Return Sub(Dialog)
-                   Controls(Dialog).OfType(Of ComboBox)().First().Text = FileName
+                   Controls(Dialog).OfType(Of ComboBox)().First(Function(C) C.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
                    Controls(Dialog).OfType(Of Button)().First(Function(B) B.Text = "Save" Or B.Text = "Open").PerformClick()
                End Sub
     End Function

@@ -17,6 +17,7 @@ Partial Module TeamList
             .Days = New Date() {Today}
             .pcupFile = ""
             .ColEquipe.Clear()
+            SQL_Reload_Equipe(.ColEquipe, .GridControl1)
         End With
         Reset()
         Return DialogResult.OK
