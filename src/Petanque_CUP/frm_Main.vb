@@ -254,7 +254,6 @@ Partial Public Class frm_Main
         AddHandler btn_EffacerNom.Click, AddressOf ApplyUiLanguage
         AddHandler BitBtn_del_joueur.Click, AddressOf ResetTeamGrid
         AddHandler GridControl1.CellContentClick, AddressOf OnFeeClick
-        AddHandler GridControl1.CellFormatting, AddressOf OnFeeFormatting
         AddHandler CopierToolStripMenuItem.Click, AddressOf CheckAllPayments
         AddHandler CopierLaVueToolStripMenuItem.Click, AddressOf UncheckAllPayments
         AddHandler PictureBox1.Click, AddressOf OnLabelsClick
@@ -346,14 +345,6 @@ Partial Public Class frm_Main
             GridControl1.CancelEdit()
             GridControl1.CurrentCell.Value = If(Checked, CheckBoxColumnOne.TrueValue, CheckBoxColumnOne.FalseValue)
             ToggleTeamPayment(sender, e)
-        End If
-    End Sub
-
-    ' La case de paiement montre la valeur de l'équipe, "True" ou "False", cochée ou non
-    Private Sub OnFeeFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs)
-        If e.ColumnIndex = CheckBoxColumnOne.Index And TypeOf e.Value Is String Then
-            e.Value = CBool(e.Value)
-            e.FormattingApplied = True
         End If
     End Sub
 

@@ -84,7 +84,6 @@ Public Class TeamTests
                    Assert.Equal({"False", "True", "False"}, Main.ColEquipe.Cast(Of cls_Equipe)().Select(Function(E) E.PaieInscription).ToArray())
                    Main.CopierToolStripMenuItem.PerformClick()
                    Assert.All(Main.ColEquipe.Cast(Of cls_Equipe)(), Sub(E) Assert.Equal("True", E.PaieInscription))
-                   Assert.Equal(True, Main.GridControl1.Rows(2).Cells(Main.CheckBoxColumnOne.Index).FormattedValue)
                    Main.CopierLaVueToolStripMenuItem.PerformClick()
                    Assert.All(Main.ColEquipe.Cast(Of cls_Equipe)(), Sub(E) Assert.Equal("False", E.PaieInscription))
                End Sub)
