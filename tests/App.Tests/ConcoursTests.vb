@@ -113,13 +113,7 @@ Public Class ConcoursTests
                    Main.TabControl1.SelectedTab = Main.TabPage_Equipes_Joueurs
                    Main.PictureBox1.PerformClick()
                    Assert.NotEmpty(Directory.GetFiles(Main.TEMPFolder))
-                   Dim Asked As Boolean = False
-                   Ui.Answer(Sub(Dialog)
-                                 Asked = True
-                                 Dialog.DialogResult = DialogResult.No
-                             End Sub)
-                   Main.Close()
-                   Assert.True(Asked)
+                   Assert.True(Ui.Asks(DialogResult.No, AddressOf Main.Close))
                    Assert.Empty(Directory.GetFiles(Main.TEMPFolder))
                End Sub)
     End Sub
@@ -160,13 +154,7 @@ Public Class ConcoursTests
     <Fact>
     Public Sub HelpAsksBeforeOpeningTheAddressAndNoDoesNothing()
         Ui.Run(Sub(Main)
-                   Dim Asked As Boolean = False
-                   Ui.Answer(Sub(Dialog)
-                                 Asked = True
-                                 Dialog.DialogResult = DialogResult.No
-                             End Sub)
-                   Main.MenuItemNine.PerformClick()
-                   Assert.True(Asked)
+                   Assert.True(Ui.Asks(DialogResult.No, AddressOf Main.MenuItemNine.PerformClick))
                End Sub)
     End Sub
 End Class

@@ -85,13 +85,7 @@ Public Class RoundTests
                    Ui.Teams(Main, 4)
                    Main.TabControl1.SelectedTab = Main.TabPage2
                    Main.Button11.PerformClick()
-                   Dim Asked As Boolean = False
-                   Ui.Answer(Sub(Dialog)
-                                 Asked = True
-                                 Dialog.DialogResult = DialogResult.OK
-                             End Sub)
-                   Ui.Edit(Main.GridControl_match, 0, Main.ColumnTen, "x")
-                   Assert.True(Asked)
+                   Assert.True(Ui.Asks(DialogResult.OK, Sub() Ui.Edit(Main.GridControl_match, 0, Main.ColumnTen, "x")))
                    Assert.Equal(Color.Red, Main.GridControl_match.Rows(0).Cells(Main.ColumnTen.Index).Style.BackColor)
                    Assert.False(Main.Button11.Enabled)
                End Sub)

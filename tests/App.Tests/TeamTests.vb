@@ -63,13 +63,7 @@ Public Class TeamTests
         Ui.Run(Sub(Main)
                    Ui.Teams(Main, 3)
                    Main.TextBox3.Text = "deux"
-                   Dim Asked As Boolean = False
-                   Ui.Answer(Sub(Dialog)
-                                 Asked = True
-                                 Dialog.DialogResult = DialogResult.OK
-                             End Sub)
-                   Main.btn_EffacerNom.PerformClick()
-                   Assert.True(Asked)
+                   Assert.True(Ui.Asks(DialogResult.OK, AddressOf Main.btn_EffacerNom.PerformClick))
                    Assert.Equal(3, Main.GridControl1.Rows.Count)
                End Sub)
     End Sub

@@ -46,6 +46,17 @@ Module Ui
         Clock.Start()
     End Sub
 
+    ' Runs the action, answering the dialog it opens with this result; True when one was opened
+    Function Asks(ByVal Result As DialogResult, ByVal Action As Action) As Boolean
+        Dim Asked As Boolean = False
+        Answer(Sub(Dialog)
+                   Asked = True
+                   Dialog.DialogResult = Result
+               End Sub)
+        Action()
+        Return Asked
+    End Function
+
     ' Presses the dialog's button that gives this result
     Function Press(ByVal Result As DialogResult) As Action(Of Form)
         Return Sub(Dialog) Dialog.DialogResult = Result
