@@ -139,6 +139,15 @@ Public Class ConcoursTests
     End Sub
 
     <Fact>
+    Public Sub AutoCompletionReadsALastSectionToTheEndOfTheFile()
+        AutoComplete_FConfig_path = TempFile("AutoComplete.cfg")
+        File.WriteAllLines(AutoComplete_FConfig_path, {"Ville", "Lyon", "Club", "Boule Lyonnaise", "Petanque Marseillaise"})
+        Dim Reading = Threading.Tasks.Task.Run(Function() LoadAutoCompleteList("Club"))
+        Assert.True(Reading.Wait(5000))
+        Assert.Equal({"Club", "Boule Lyonnaise", "Petanque Marseillaise"}, Reading.Result.Cast(Of String)())
+    End Sub
+
+    <Fact>
     Public Sub ALanguageFlagSetsTheLanguageAndWritesItIntoTheOptions()
         Ui.Run(Sub(Main)
                    Dim Options As String = TempFile("Options.cfg")

@@ -23,7 +23,8 @@ Module ConfigFiles
 
     ''' <summary>
     ''' The returned list starts at the line equal to Type and includes it. Reading stops at the
-    ''' first line containing the next section name, and that line is added too.
+    ''' first line containing the next section name, and that line is added too, or at the end of
+    ''' the file.
     ''' </summary>
     Public Function LoadAutoCompleteList(ByVal Type As String) As AutoCompleteStringCollection
         Dim AutocompleteList = New AutoCompleteStringCollection()
@@ -49,7 +50,7 @@ Module ConfigFiles
             If Continue_Add Then
                 AutocompleteList.Add(line)
             End If
-        Loop Until InStr(line, ToFind, CompareMethod.Text) > 0
+        Loop Until sr.EndOfStream OrElse InStr(line, ToFind, CompareMethod.Text) > 0
 
         sr.Close()
 
@@ -66,12 +67,12 @@ Module ConfigFiles
         ' the last value wins. An absent key returns "".
         Do
             line = sr.ReadLine
-            If line.Length > 0 Then
+            If Len(line) > 0 Then
                 If Not GetChar(line, 1) = "#" Then
                     ' Only the first colon splits, so "Key:a:b" gives the value "a:b".
                     Reslt = Split(line, ":", 2, CompareMethod.Text)(0)
                     If Reslt = Type Then
-                        Resultat = Split(line, ":", 2, CompareMethod.Text)(1)
+                        Resultat = Mid(line, Len(Reslt) + 2)
                     End If
                 End If
             End If
