@@ -321,11 +321,11 @@ Partial Public Class frm_Main
 #End Region
     Private Sub OnOpenPcupClick(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        If pcupFile = StringResolver.GetString(736856823) Then
+        ' A loaded tournament is closed first, which asks whether to save it.
+        If Not pcupFile = StringResolver.GetString(736856823) Then
             TeamList.CloseConcours()
-        Else
-            TeamList.OpenConcours()
         End If
+        TeamList.OpenConcours()
 
     End Sub
 End Class

@@ -89,6 +89,19 @@ Public Class ConcoursTests
     End Sub
 
     <Fact>
+    Public Sub OpenAsksWhetherToSaveTheTournamentItReplaces()
+        Dim FileName As String = TempFile("remplace.pcup")
+        Ui.Run(Sub(Main)
+                   SaveTwoRounds(Main, FileName)
+                   Ui.Teams(Main, 1)
+                   Ui.Answer(Ui.Press(DialogResult.Yes), Ui.Choose(FileName))
+                   Main.btn_open.PerformClick()
+                   Assert.Equal(4, File.ReadAllLines(FileName).Count(Function(L) FileHelper.TDecrypt(L).StartsWith("Equipe")))
+                   Assert.Equal(4, Main.GridControl1.Rows.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CloseAsksToSaveThenEmptiesTheWindow()
         Dim FileName As String = TempFile("ferme.pcup")
         Ui.Run(Sub(Main)
