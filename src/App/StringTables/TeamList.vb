@@ -1,6 +1,6 @@
 Namespace App.StringTables
 Partial Module TeamList
-    Public Sub AddTeam(ByVal Id_Event As Integer, ByVal Nom As String, ByVal Personnes As String, ByVal Club As String, ByVal Pays As String, Ville As String, Province As String, EmailG As String, IsVeteran As Boolean, Coll As Collection, dgView As DataGridView, SourceBind As BindingSource)
+    Public Sub AddTeam(ByVal Id_Event As Integer, ByVal Nom_1 As String, ByVal Nom_2 As String, ByVal Nom_3 As String, ByVal Club As String, Lic_1 As String, Lic_2 As String, Lic_3 As String, PaieInscription As Boolean, Coll As Collection, dgView As DataGridView, SourceBind As BindingSource)
         Dim NewEquipe As Petanque_CUP.cls_Equipe
         Dim Higher_ID As Integer = 1
         ' New Id and Seed are the last item's values plus one, so the collection must be kept in
@@ -15,7 +15,7 @@ Partial Module TeamList
             Higher_Seed = Coll.Item(Coll.Count).Equipe + 1
         End If
 
-        NewEquipe = New Petanque_CUP.cls_Equipe(Higher_ID, Higher_Seed, Nom, Personnes, Club, Pays, Ville, Province, EmailG, IsVeteran)
+        NewEquipe = New Petanque_CUP.cls_Equipe(Higher_ID, Higher_Seed, Nom_1, Nom_2, Nom_3, Club, Lic_1, Lic_2, Lic_3, PaieInscription)
 
         ' The Id string is the key, so a repeated Id makes Add throw.
         Coll.Add(NewEquipe, Higher_ID & "")
