@@ -46,9 +46,7 @@ Public Class ConcoursTests
     Private Shared Sub SaveTwoRounds(ByVal Main As frm_Main, ByVal FileName As String)
         Ui.Answer(Ui.Type("Coupe"), Ui.Type("1"), Ui.Choose(FileName))
         Main.btn_new.PerformClick()
-        Ui.Teams(Main, 3)
-        Main.TabControl1.SelectedTab = Main.TabPage2
-        Main.Button11.PerformClick()
+        Ui.FirstRound(Main, 3)
         Ui.Scores(Main, 4)
         Main.Button11.PerformClick()
         Ui.Scores(Main, 11)

@@ -3,9 +3,7 @@ Public Class RoundTests
     <Fact>
     Public Sub NextRoundDrawsTheFirstRoundInTeamOrderWithArbitresAndTerrainsInTurn()
         Ui.Run(Sub(Main)
-                   Ui.Teams(Main, 4)
-                   Main.TabControl1.SelectedTab = Main.TabPage2
-                   Main.Button11.PerformClick()
+                   Ui.FirstRound(Main, 4)
                    Assert.Equal({"1-2", "3-4"}, Ui.Pairs(Main))
                    Assert.Equal({"Arbitre 1", "Arbitre 2"}, Main.GridControl_match.Rows.Cast(Of DataGridViewRow)().Select(Function(R) CStr(R.Cells(Main.ColumnSeven.Index).Value)).ToArray())
                    Assert.Equal({"1", "2"}, Main.GridControl_match.Rows.Cast(Of DataGridViewRow)().Select(Function(R) CStr(R.Cells(Main.ColumnEight.Index).Value)).ToArray())
@@ -64,9 +62,7 @@ Public Class RoundTests
     <Fact>
     Public Sub ScoresUpdateTheStandingsAndOpenTheNextRoundOnlyWhenComplete()
         Ui.Run(Sub(Main)
-                   Ui.Teams(Main, 4)
-                   Main.TabControl1.SelectedTab = Main.TabPage2
-                   Main.Button11.PerformClick()
+                   Ui.FirstRound(Main, 4)
                    Ui.Edit(Main.GridControl_match, 0, Main.ColumnTen, "13")
                    Ui.Edit(Main.GridControl_match, 0, Main.ColumnEleven, "7")
                    Assert.False(Main.Button11.Enabled)
@@ -82,9 +78,7 @@ Public Class RoundTests
     <Fact>
     Public Sub AWrongScoreTurnsTheCellRedWithTheMessage()
         Ui.Run(Sub(Main)
-                   Ui.Teams(Main, 4)
-                   Main.TabControl1.SelectedTab = Main.TabPage2
-                   Main.Button11.PerformClick()
+                   Ui.FirstRound(Main, 4)
                    Assert.True(Ui.Asks(DialogResult.OK, Sub() Ui.Edit(Main.GridControl_match, 0, Main.ColumnTen, "x")))
                    Assert.Equal(Color.Red, Main.GridControl_match.Rows(0).Cells(Main.ColumnTen.Index).Style.BackColor)
                    Assert.False(Main.Button11.Enabled)
@@ -94,9 +88,7 @@ Public Class RoundTests
     <Fact>
     Public Sub ArbitreTerrainAndTickGoIntoTheMatchTables()
         Ui.Run(Sub(Main)
-                   Ui.Teams(Main, 4)
-                   Main.TabControl1.SelectedTab = Main.TabPage2
-                   Main.Button11.PerformClick()
+                   Ui.FirstRound(Main, 4)
                    Ui.Edit(Main.GridControl_match, 1, Main.ColumnSeven, "Paul")
                    Ui.Edit(Main.GridControl_match, 1, Main.ColumnEight, "9")
                    Assert.Equal({"Paul", "9"}, {Main.TabMatch(1, 5), Main.TabMatch(1, 6)})
@@ -131,9 +123,7 @@ Public Class RoundTests
     <Fact>
     Public Sub ResetEmptiesRoundsStandingsAndResultsButKeepsTheTeams()
         Ui.Run(Sub(Main)
-                   Ui.Teams(Main, 4)
-                   Main.TabControl1.SelectedTab = Main.TabPage2
-                   Main.Button11.PerformClick()
+                   Ui.FirstRound(Main, 4)
                    Ui.Scores(Main, 3)
                    Main.Button12.PerformClick()
                    Assert.Null(Main.Rencontre)
@@ -149,9 +139,7 @@ Public Class RoundTests
     Public Sub ResultsShowTheRankingThePodiumAndTheTeamsPlayers()
         Ui.Run(Sub(Main)
                    Main.TypeEquipe = 2
-                   Ui.Teams(Main, 4)
-                   Main.TabControl1.SelectedTab = Main.TabPage2
-                   Main.Button11.PerformClick()
+                   Ui.FirstRound(Main, 4)
                    Ui.Edit(Main.GridControl_match, 0, Main.ColumnTen, "2")
                    Ui.Edit(Main.GridControl_match, 0, Main.ColumnEleven, "13")
                    Ui.Edit(Main.GridControl_match, 1, Main.ColumnTen, "13")
@@ -168,9 +156,7 @@ Public Class RoundTests
     <Fact>
     Public Sub PrintWritesTheDisplayedRoundAsAPageAndShowsIt()
         Ui.Run(Sub(Main)
-                   Ui.Teams(Main, 4)
-                   Main.TabControl1.SelectedTab = Main.TabPage2
-                   Main.Button11.PerformClick()
+                   Ui.FirstRound(Main, 4)
                    Ui.Scores(Main, 8)
                    Ui.Answer(Sub(Dialog) Dialog.Close())
                    Main.btn_printer.PerformClick()

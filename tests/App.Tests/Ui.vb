@@ -96,6 +96,13 @@ Module Ui
         Next
     End Sub
 
+    ' Enters the teams, then draws the first round from the Concours tab
+    Sub FirstRound(ByVal Main As frm_Main, ByVal Count As Integer)
+        Teams(Main, Count)
+        Main.TabControl1.SelectedTab = Main.TabPage2
+        Main.Button11.PerformClick()
+    End Sub
+
     ' Clicks in the middle of a grid's cell, as the mouse does
     Sub Click(ByVal Grid As DataGridView, ByVal Cell As DataGridViewCell)
         Dim Bounds As Rectangle = Grid.GetCellDisplayRectangle(Cell.ColumnIndex, Cell.RowIndex, False)
