@@ -152,7 +152,7 @@ Partial Public Class frm_Main
     End Sub
 
 
-    Private Sub RefreshMatchGrid(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DrawNextRound(ByVal sender As Object, ByVal e As EventArgs)
 
         Dim Nom_1 As String
         Dim Nom_2 As String
@@ -389,25 +389,25 @@ Partial Public Class frm_Main
 
     ''' <summary>
     ''' Each key passed here must equal one of the Case values in ConfirmAndOpenLink and
-    ''' RefreshMatchGrid. Otherwise those methods fall to Case Else.
+    ''' DrawNextRound. Otherwise those methods fall to Case Else.
     ''' </summary>
-    Private Sub SelectModePoule(sender As Object, e As EventArgs)
+    Private Sub SelectLanguageFrench(sender As Object, e As EventArgs)
         FileHelper.ChangeUiLang(StringResolver.GetString(736856825))
     End Sub
 
-    Private Sub SelectModeRound(sender As Object, e As EventArgs)
+    Private Sub SelectLanguageEnglish(sender As Object, e As EventArgs)
         FileHelper.ChangeUiLang(StringResolver.GetString(736856773))
     End Sub
 
-    Private Sub SelectModeElimination(sender As Object, e As EventArgs)
+    Private Sub SelectLanguageSpanish(sender As Object, e As EventArgs)
         FileHelper.ChangeUiLang(StringResolver.GetString(736856768))
     End Sub
 
-    Private Sub SelectModeLadder(sender As Object, e As EventArgs)
+    Private Sub SelectLanguageGerman(sender As Object, e As EventArgs)
         FileHelper.ChangeUiLang(StringResolver.GetString(736856769))
     End Sub
 
-    Private Sub SelectModeFinal(sender As Object, e As EventArgs)
+    Private Sub SelectLanguageItalian(sender As Object, e As EventArgs)
         FileHelper.ChangeUiLang(StringResolver.GetString(736856771))
     End Sub
 

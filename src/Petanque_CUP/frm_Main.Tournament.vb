@@ -40,7 +40,7 @@ Partial Public Class frm_Main
                 GridControl_match.Enabled = True
 
                 'Sauvegarde de l'équipe en cours
-                TeamList.SaveEquipe(TypeEquipe, NomConcours, Days)
+                TeamList.SaveConcours(TypeEquipe, NomConcours, Days)
                 TeamList.FillTeamListDTG(ColEquipe, Me.GridControl1)
             Else : Exit Sub
             End If
@@ -51,8 +51,8 @@ Partial Public Class frm_Main
         StartTournament(sender, e)
     End Sub
 
-    Private Sub OnHostEventRaised(ByVal sender As Object, ByVal e As System.EventArgs)
-        Me.HandleHostEvent(sender, e)
+    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As System.EventArgs)
+        Me.PrepareForm(sender, e)
     End Sub
 
     Private Sub OnOpenClick(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -85,7 +85,7 @@ Partial Public Class frm_Main
 
 #End Region
 #Region "TEAMS GRID"
-    Private Sub OnSendTeamClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnDeleteTeamClick(ByVal sender As Object, ByVal e As System.EventArgs)
         'On prépare le FILL pour le bouton supprimer
         BtnSenderEquipe = Button1
         ' CurrentRow is Nothing on an empty grid, so the lookup runs only when rows exist.
@@ -95,18 +95,18 @@ Partial Public Class frm_Main
         End If
     End Sub
 
-    Private Sub OnTeamGridClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        SelectTeamRow(sender, e)
+    Private Sub OnEditTeamClick(ByVal sender As Object, ByVal e As System.EventArgs)
+        EditSelectedTeam(sender, e)
     End Sub
 
-    Private Sub OnRefreshTeamsClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        TeamList.RefreshTeams()
+    Private Sub OnCurrentRoundClick(ByVal sender As Object, ByVal e As System.EventArgs)
+        TeamList.ShowCurrentRound()
     End Sub
 
 #End Region
 #Region "SEARCH"
 
-    Private Sub ApplyUiLanguage(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SearchTeams(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim ListForeColor As Short
         Dim CurrentColor As Color
         Dim Index As Integer
@@ -201,7 +201,7 @@ Partial Public Class frm_Main
 
 #End Region
 #Region "RENCCONTRE"
-    Private Sub OnMatchCellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub OnMatchCellEndEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         Dim MsgInfo As String
 
         Dim IndexLigneScoreBoxSelect As String

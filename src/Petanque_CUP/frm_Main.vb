@@ -235,7 +235,7 @@ Partial Public Class frm_Main
 
     Public Sub New()
         InitializeComponent()
-        AddHandler Me.Load, AddressOf OnHostEventRaised
+        AddHandler Me.Load, AddressOf OnFormLoad
         AddHandler Me.FormClosing, AddressOf OnFormClosing
         AddHandler btn_new.Click, AddressOf OnStartClick
         AddHandler ToolStripMenuItem2.Click, AddressOf StartTournament
@@ -248,35 +248,35 @@ Partial Public Class frm_Main
         AddHandler ButtonTwo.Click, AddressOf OnDataCloseClick
         AddHandler QuitterToolStripMenuItem.Click, AddressOf OnExitClick
         AddHandler btn_BreveEtape.Click, AddressOf OnAddTeamClick
-        AddHandler btn_SuivantEtape.Click, AddressOf OnTeamGridClick
-        AddHandler GridControl1.DoubleClick, AddressOf OnTeamGridClick
-        AddHandler Button1.Click, AddressOf OnSendTeamClick
-        AddHandler btn_EffacerNom.Click, AddressOf ApplyUiLanguage
+        AddHandler btn_SuivantEtape.Click, AddressOf OnEditTeamClick
+        AddHandler GridControl1.DoubleClick, AddressOf OnEditTeamClick
+        AddHandler Button1.Click, AddressOf OnDeleteTeamClick
+        AddHandler btn_EffacerNom.Click, AddressOf SearchTeams
         AddHandler BitBtn_del_joueur.Click, AddressOf ResetTeamGrid
         AddHandler GridControl1.CellContentClick, AddressOf OnFeeClick
         AddHandler CopierToolStripMenuItem.Click, AddressOf CheckAllPayments
         AddHandler CopierLaVueToolStripMenuItem.Click, AddressOf UncheckAllPayments
         AddHandler PictureBox1.Click, AddressOf OnLabelsClick
-        AddHandler Button11.Click, AddressOf RefreshMatchGrid
+        AddHandler Button11.Click, AddressOf DrawNextRound
         AddHandler Button10.Click, AddressOf OnPreviousRoundClick
         AddHandler Button12.Click, AddressOf ResetTournament
-        AddHandler GridControl_match.CellEndEdit, AddressOf OnMatchCellClick
-        AddHandler RafraichirLaVueToolStripMenuItem.Click, AddressOf OnRefreshTeamsClick
+        AddHandler GridControl_match.CellEndEdit, AddressOf OnMatchCellEndEdit
+        AddHandler RafraichirLaVueToolStripMenuItem.Click, AddressOf OnCurrentRoundClick
         AddHandler dataGridView_prog.CellMouseEnter, AddressOf ShowTeamToolTip
         AddHandler btn_manage_sponsor.Click, AddressOf ConfirmAndOpenLink
         AddHandler MenuItemNine.Click, AddressOf OnConfirmLinkClick
         AddHandler MenuItemOne.Click, Sub() EditFile(OptionsFConfig_path, False)
         AddHandler MenuItemTwo.Click, Sub() EditFile(pcupFile, True)
         AddHandler MenuItemThree.Click, Sub() EditFile(AutoComplete_FConfig_path, False)
-        AddHandler MenuItemEleven.Click, AddressOf SelectModePoule
-        AddHandler MenuItemTwelve.Click, AddressOf SelectModeRound
-        AddHandler MenuItemThirteen.Click, AddressOf SelectModeLadder
-        AddHandler MenuItemFourteen.Click, AddressOf SelectModeElimination
-        AddHandler MenuItemFifteen.Click, AddressOf SelectModeFinal
+        AddHandler MenuItemEleven.Click, AddressOf SelectLanguageFrench
+        AddHandler MenuItemTwelve.Click, AddressOf SelectLanguageEnglish
+        AddHandler MenuItemThirteen.Click, AddressOf SelectLanguageGerman
+        AddHandler MenuItemFourteen.Click, AddressOf SelectLanguageSpanish
+        AddHandler MenuItemFifteen.Click, AddressOf SelectLanguageItalian
     End Sub
 
     ' Prépare le formulaire au chargement : collections, dossier temporaire, options, auto-complétion
-    Private Sub HandleHostEvent(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PrepareForm(ByVal sender As Object, ByVal e As System.EventArgs)
         ColEquipe = New Collection
         ListeArbitre = New Collection
         ListeTerrain = New Collection
@@ -303,11 +303,11 @@ Partial Public Class frm_Main
         TextBox3.Text = StringResolver.GetString(736856823)
         txt_NomEquipe.Text = StringResolver.GetString(736856823)
         txt_PrenomEquipe.Text = StringResolver.GetString(736856823)
-        TeamList.SQL_Reload_Equipe(ColEquipe, GridControl1)
+        TeamList.Reload_Equipe(ColEquipe, GridControl1)
     End Sub
 
     ' Modifie l'équipe de la ligne courante
-    Private Sub SelectTeamRow(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub EditSelectedTeam(ByVal sender As Object, ByVal e As System.EventArgs)
         If GridControl1.CurrentRow Is Nothing Then Exit Sub
         Dim Equipe As cls_Equipe = ColEquipe(CStr(GridControl1.CurrentRow.Cells(ColumnOne.Name).Value))
         Dim Dialog As New frm_AddTeam
@@ -326,7 +326,7 @@ Partial Public Class frm_Main
             Equipe.Lic_1 = Dialog.LicenceJ1TextBox.Text
             Equipe.Lic_2 = Dialog.LicenceJ2TextBox.Text
             Equipe.Lic_3 = Dialog.LicenceJ3TextBox.Text
-            TeamList.SQL_Reload_Equipe(ColEquipe, GridControl1)
+            TeamList.Reload_Equipe(ColEquipe, GridControl1)
         End If
     End Sub
 
@@ -349,7 +349,7 @@ Partial Public Class frm_Main
     End Sub
 
     Private Sub OnSaveClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        TeamList.SaveEquipe(TypeEquipe, NomConcours, Days)
+        TeamList.SaveConcours(TypeEquipe, NomConcours, Days)
     End Sub
 
     ' Le tour affiché, en page HTML dans le dossier temporaire

@@ -11,7 +11,7 @@ Module FileHelper
         If String.IsNullOrEmpty(NomConcours) Then Return True
         Select Case MsgBox("Enregistrer le concours " & NomConcours & " ?", Style Or MsgBoxStyle.Question, NomConcours)
             Case MsgBoxResult.Yes
-                TeamList.SaveEquipe(Petanque_CUP.frm_Main.TypeEquipe, NomConcours, Petanque_CUP.frm_Main.Days)
+                TeamList.SaveConcours(Petanque_CUP.frm_Main.TypeEquipe, NomConcours, Petanque_CUP.frm_Main.Days)
                 Return True
             Case MsgBoxResult.No
                 Return True

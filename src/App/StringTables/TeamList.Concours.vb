@@ -17,7 +17,7 @@ Partial Module TeamList
             .Days = New Date() {Today}
             .pcupFile = ""
             .ColEquipe.Clear()
-            SQL_Reload_Equipe(.ColEquipe, .GridControl1)
+            Reload_Equipe(.ColEquipe, .GridControl1)
         End With
         Reset()
         Return DialogResult.OK
@@ -27,7 +27,7 @@ Partial Module TeamList
     ''' Writes the tournament, its teams, its matches with their results and the current round to
     ''' pcupFile, one record a line, each line through TEncrypt. Asks for the file the first time.
     ''' </summary>
-    Public Sub SaveEquipe(ByVal TypeEquipe As Integer, ByVal NomConcours As String, ByVal Days() As Date)
+    Public Sub SaveConcours(ByVal TypeEquipe As Integer, ByVal NomConcours As String, ByVal Days() As Date)
         With Petanque_CUP.frm_Main
             If String.IsNullOrEmpty(.pcupFile) Then
                 Dim Dialog As New SaveFileDialog()
@@ -114,8 +114,8 @@ Partial Module TeamList
             End If
 
             .pcupFile = Dialog.FileName
-            SQL_Reload_Equipe(.ColEquipe, .GridControl1)
-            RefreshTeams()
+            Reload_Equipe(.ColEquipe, .GridControl1)
+            ShowCurrentRound()
         End With
     End Sub
 
@@ -130,20 +130,20 @@ Partial Module TeamList
                 .TypeEquipe = 0
                 .Days = Nothing
                 .ColEquipe.Clear()
-                SQL_Reload_Equipe(.ColEquipe, .GridControl1)
+                Reload_Equipe(.ColEquipe, .GridControl1)
                 Reset()
             End If
         End With
     End Sub
 
     Public Sub FillTeamListDTG(ByVal Coll As Collection, ByVal dgView As DataGridView)
-        SQL_Reload_Equipe(Coll, dgView)
+        Reload_Equipe(Coll, dgView)
     End Sub
 
     ''' <summary>
     ''' Binds the team grid to the collection through a new BindingSource.
     ''' </summary>
-    Public Sub SQL_Reload_Equipe(ByVal Coll As Collection, ByVal dgView As DataGridView)
+    Public Sub Reload_Equipe(ByVal Coll As Collection, ByVal dgView As DataGridView)
         Dim SourceBind As New BindingSource
         SourceBind.DataSource = Coll
         dgView.DataSource = Nothing
@@ -162,7 +162,7 @@ Partial Module TeamList
     ''' <summary>
     ''' Back to the current round: its matches, its scores open to entry, the standings.
     ''' </summary>
-    Public Sub RefreshTeams()
+    Public Sub ShowCurrentRound()
         With Petanque_CUP.frm_Main
             .TourAffich = .TourActuel
             DisplayTour(.TourAffich, .Rencontre, .TabClassement, .TabMatch, .GridControl_match, .GridControl_equipes)

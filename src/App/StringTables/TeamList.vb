@@ -45,7 +45,7 @@ Partial Module TeamList
                 End If
             Next
             Coll.Remove(bonkey)
-            SQL_Reload_Equipe(Coll, dgView)
+            Reload_Equipe(Coll, dgView)
         End If
 
     End Sub
