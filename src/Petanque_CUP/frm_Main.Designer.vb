@@ -8,29 +8,29 @@ Partial Class frm_Main
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_Main))
         Me.SplitContainer1 = New System.Windows.Forms.SplitContainer()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.PictureBox1 = New System.Windows.Forms.Button()
+        Me.buttonEtiquettes = New System.Windows.Forms.Button()
         Me.btn_ShareNet = New System.Windows.Forms.Button()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
         Me.ButtonOne = New System.Windows.Forms.Button()
         Me.ButtonTwo = New System.Windows.Forms.Button()
         Me.btn_InfosEquipes = New System.Windows.Forms.Button()
-        Me.btn_BreveEtape = New System.Windows.Forms.Button()
-        Me.btn_SuivantEtape = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.buttonJoueurAjouter = New System.Windows.Forms.Button()
+        Me.buttonJoueurModifier = New System.Windows.Forms.Button()
+        Me.buttonJoueurSupprimer = New System.Windows.Forms.Button()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
-        Me.btn_EffacerNom = New System.Windows.Forms.Button()
-        Me.BitBtn_del_joueur = New System.Windows.Forms.Button()
-        Me.txt_PrenomEquipe = New System.Windows.Forms.TextBox()
+        Me.buttonJoueurRechercher = New System.Windows.Forms.Button()
+        Me.buttonJoueursInit = New System.Windows.Forms.Button()
+        Me.textBoxJoueurClub = New System.Windows.Forms.TextBox()
         Me.Label3 = New System.Windows.Forms.Label()
-        Me.txt_NomEquipe = New System.Windows.Forms.TextBox()
+        Me.textBoxJoueurNom = New System.Windows.Forms.TextBox()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.TextBox3 = New System.Windows.Forms.TextBox()
+        Me.textBoxJoueurEquipe = New System.Windows.Forms.TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.GridControl1 = New System.Windows.Forms.DataGridView()
         Me.CheckBoxColumnOne = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.ContextMenuEquipesJoueur = New System.Windows.Forms.ContextMenuStrip(Me._components)
-        Me.CopierToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.CopierLaVueToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.selectionnerToutToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.deselectionnerToutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SplitContainer2 = New System.Windows.Forms.SplitContainer()
         Me.SplitContainer3 = New System.Windows.Forms.SplitContainer()
         Me.GridControl_match = New System.Windows.Forms.DataGridView()
@@ -45,10 +45,10 @@ Partial Class frm_Main
         Me.MenuRVM = New System.Windows.Forms.ContextMenuStrip(Me._components)
         Me.RafraichirLaVueToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Button12 = New System.Windows.Forms.Button()
-        Me.Label17 = New System.Windows.Forms.Label()
-        Me.Button10 = New System.Windows.Forms.Button()
-        Me.Button11 = New System.Windows.Forms.Button()
-        Me.GridControl_equipes = New System.Windows.Forms.DataGridView()
+        Me.labelTour = New System.Windows.Forms.Label()
+        Me.buttonConcoursPrecedent = New System.Windows.Forms.Button()
+        Me.buttonConcoursSuivant = New System.Windows.Forms.Button()
+        Me.dataGridViewConcoursClassement = New System.Windows.Forms.DataGridView()
         Me.ColumnThirteen = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ColumnFourteen = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ColumnFifteen = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -72,7 +72,7 @@ Partial Class frm_Main
         Me.ToolbarBtton_add_player = New System.Windows.Forms.ToolStripButton()
         Me.ToolbarBtton_add_coach = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.btn_manage_sponsor = New System.Windows.Forms.ToolStripButton()
+        Me.helpToolStripButton = New System.Windows.Forms.ToolStripButton()
         Me.TabControl1 = New System.Windows.Forms.TabControl()
         Me.TabPage_Equipes_Joueurs = New System.Windows.Forms.TabPage()
         Me.TabPage2 = New System.Windows.Forms.TabPage()
@@ -81,7 +81,7 @@ Partial Class frm_Main
         Me.TextBox_2 = New System.Windows.Forms.TextBox()
         Me.TextBox_1 = New System.Windows.Forms.TextBox()
         Me.lbl_imageCup = New System.Windows.Forms.PictureBox()
-        Me.dataGridView_prog = New System.Windows.Forms.DataGridView()
+        Me.dataGridViewResultatClassement = New System.Windows.Forms.DataGridView()
         Me.ColumnNineteen = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ColumnTwenty = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ResultWonColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -157,7 +157,7 @@ Partial Class frm_Main
         Me.SplitContainer3.SuspendLayout()
         CType(Me.GridControl_match, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.MenuRVM.SuspendLayout()
-        CType(Me.GridControl_equipes, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dataGridViewConcoursClassement, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.StatusStrip1.SuspendLayout()
         Me.ToolStrip1.SuspendLayout()
         Me.TabControl1.SuspendLayout()
@@ -165,7 +165,7 @@ Partial Class frm_Main
         Me.TabPage2.SuspendLayout()
         Me.TabCoupeOption.SuspendLayout()
         CType(Me.lbl_imageCup, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.dataGridView_prog, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dataGridViewResultatClassement, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.MainMenuStrip.SuspendLayout()
         CType(Me.BindingSource_Player_team, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -190,7 +190,7 @@ Partial Class frm_Main
         '
         'GroupBox1
         '
-        Me.GroupBox1.Controls.Add(Me.PictureBox1)
+        Me.GroupBox1.Controls.Add(Me.buttonEtiquettes)
         Me.GroupBox1.Controls.Add(Me.btn_ShareNet)
         resources.ApplyResources(Me.GroupBox1, "GroupBox1")
         Me.GroupBox1.Name = "GroupBox1"
@@ -198,10 +198,10 @@ Partial Class frm_Main
         '
         'PictureBox1
         '
-        Me.PictureBox1.Image = My.Resources.Resource_PCUP.view_list_text_3
-        resources.ApplyResources(Me.PictureBox1, "PictureBox1")
-        Me.PictureBox1.Name = "PictureBox1"
-        Me.PictureBox1.UseVisualStyleBackColor = True
+        Me.buttonEtiquettes.Image = My.Resources.Resource_PCUP.view_list_text_3
+        resources.ApplyResources(Me.buttonEtiquettes, "PictureBox1")
+        Me.buttonEtiquettes.Name = "PictureBox1"
+        Me.buttonEtiquettes.UseVisualStyleBackColor = True
         '
         'btn_ShareNet
         '
@@ -215,9 +215,9 @@ Partial Class frm_Main
         Me.GroupBox2.Controls.Add(Me.ButtonOne)
         Me.GroupBox2.Controls.Add(Me.ButtonTwo)
         Me.GroupBox2.Controls.Add(Me.btn_InfosEquipes)
-        Me.GroupBox2.Controls.Add(Me.btn_BreveEtape)
-        Me.GroupBox2.Controls.Add(Me.btn_SuivantEtape)
-        Me.GroupBox2.Controls.Add(Me.Button1)
+        Me.GroupBox2.Controls.Add(Me.buttonJoueurAjouter)
+        Me.GroupBox2.Controls.Add(Me.buttonJoueurModifier)
+        Me.GroupBox2.Controls.Add(Me.buttonJoueurSupprimer)
         resources.ApplyResources(Me.GroupBox2, "GroupBox2")
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.TabStop = False
@@ -243,34 +243,34 @@ Partial Class frm_Main
         '
         'btn_BreveEtape
         '
-        Me.btn_BreveEtape.Image = My.Resources.Resource_PCUP.user_group_new_2
-        resources.ApplyResources(Me.btn_BreveEtape, "btn_BreveEtape")
-        Me.btn_BreveEtape.Name = "btn_BreveEtape"
-        Me.btn_BreveEtape.UseVisualStyleBackColor = True
+        Me.buttonJoueurAjouter.Image = My.Resources.Resource_PCUP.user_group_new_2
+        resources.ApplyResources(Me.buttonJoueurAjouter, "btn_BreveEtape")
+        Me.buttonJoueurAjouter.Name = "btn_BreveEtape"
+        Me.buttonJoueurAjouter.UseVisualStyleBackColor = True
         '
         'btn_SuivantEtape
         '
-        Me.btn_SuivantEtape.Image = My.Resources.Resource_PCUP.user_group_properties
-        resources.ApplyResources(Me.btn_SuivantEtape, "btn_SuivantEtape")
-        Me.btn_SuivantEtape.Name = "btn_SuivantEtape"
-        Me.btn_SuivantEtape.UseVisualStyleBackColor = True
+        Me.buttonJoueurModifier.Image = My.Resources.Resource_PCUP.user_group_properties
+        resources.ApplyResources(Me.buttonJoueurModifier, "btn_SuivantEtape")
+        Me.buttonJoueurModifier.Name = "btn_SuivantEtape"
+        Me.buttonJoueurModifier.UseVisualStyleBackColor = True
         '
         'Button1
         '
-        Me.Button1.Image = My.Resources.Resource_PCUP.user_group_delete_2
-        resources.ApplyResources(Me.Button1, "Button1")
-        Me.Button1.Name = "Button1"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.buttonJoueurSupprimer.Image = My.Resources.Resource_PCUP.user_group_delete_2
+        resources.ApplyResources(Me.buttonJoueurSupprimer, "Button1")
+        Me.buttonJoueurSupprimer.Name = "Button1"
+        Me.buttonJoueurSupprimer.UseVisualStyleBackColor = True
         '
         'GroupBox3
         '
-        Me.GroupBox3.Controls.Add(Me.btn_EffacerNom)
-        Me.GroupBox3.Controls.Add(Me.BitBtn_del_joueur)
-        Me.GroupBox3.Controls.Add(Me.txt_PrenomEquipe)
+        Me.GroupBox3.Controls.Add(Me.buttonJoueurRechercher)
+        Me.GroupBox3.Controls.Add(Me.buttonJoueursInit)
+        Me.GroupBox3.Controls.Add(Me.textBoxJoueurClub)
         Me.GroupBox3.Controls.Add(Me.Label3)
-        Me.GroupBox3.Controls.Add(Me.txt_NomEquipe)
+        Me.GroupBox3.Controls.Add(Me.textBoxJoueurNom)
         Me.GroupBox3.Controls.Add(Me.Label2)
-        Me.GroupBox3.Controls.Add(Me.TextBox3)
+        Me.GroupBox3.Controls.Add(Me.textBoxJoueurEquipe)
         Me.GroupBox3.Controls.Add(Me.Label1)
         resources.ApplyResources(Me.GroupBox3, "GroupBox3")
         Me.GroupBox3.Name = "GroupBox3"
@@ -278,22 +278,22 @@ Partial Class frm_Main
         '
         'btn_EffacerNom
         '
-        Me.btn_EffacerNom.Image = My.Resources.Resource_PCUP.zoom
-        resources.ApplyResources(Me.btn_EffacerNom, "btn_EffacerNom")
-        Me.btn_EffacerNom.Name = "btn_EffacerNom"
-        Me.btn_EffacerNom.UseVisualStyleBackColor = True
+        Me.buttonJoueurRechercher.Image = My.Resources.Resource_PCUP.zoom
+        resources.ApplyResources(Me.buttonJoueurRechercher, "btn_EffacerNom")
+        Me.buttonJoueurRechercher.Name = "btn_EffacerNom"
+        Me.buttonJoueurRechercher.UseVisualStyleBackColor = True
         '
         'BitBtn_del_joueur
         '
-        Me.BitBtn_del_joueur.Image = My.Resources.Resource_PCUP.edit_redo_3
-        resources.ApplyResources(Me.BitBtn_del_joueur, "BitBtn_del_joueur")
-        Me.BitBtn_del_joueur.Name = "BitBtn_del_joueur"
-        Me.BitBtn_del_joueur.UseVisualStyleBackColor = True
+        Me.buttonJoueursInit.Image = My.Resources.Resource_PCUP.edit_redo_3
+        resources.ApplyResources(Me.buttonJoueursInit, "BitBtn_del_joueur")
+        Me.buttonJoueursInit.Name = "BitBtn_del_joueur"
+        Me.buttonJoueursInit.UseVisualStyleBackColor = True
         '
         'txt_PrenomEquipe
         '
-        resources.ApplyResources(Me.txt_PrenomEquipe, "txt_PrenomEquipe")
-        Me.txt_PrenomEquipe.Name = "txt_PrenomEquipe"
+        resources.ApplyResources(Me.textBoxJoueurClub, "txt_PrenomEquipe")
+        Me.textBoxJoueurClub.Name = "txt_PrenomEquipe"
         '
         'Label3
         '
@@ -302,8 +302,8 @@ Partial Class frm_Main
         '
         'txt_NomEquipe
         '
-        resources.ApplyResources(Me.txt_NomEquipe, "txt_NomEquipe")
-        Me.txt_NomEquipe.Name = "txt_NomEquipe"
+        resources.ApplyResources(Me.textBoxJoueurNom, "txt_NomEquipe")
+        Me.textBoxJoueurNom.Name = "txt_NomEquipe"
         '
         'Label2
         '
@@ -312,8 +312,8 @@ Partial Class frm_Main
         '
         'TextBox3
         '
-        resources.ApplyResources(Me.TextBox3, "TextBox3")
-        Me.TextBox3.Name = "TextBox3"
+        resources.ApplyResources(Me.textBoxJoueurEquipe, "TextBox3")
+        Me.textBoxJoueurEquipe.Name = "TextBox3"
         '
         'Label1
         '
@@ -346,19 +346,19 @@ Partial Class frm_Main
         '
         'ContextMenuEquipesJoueur
         '
-        Me.ContextMenuEquipesJoueur.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CopierToolStripMenuItem, Me.CopierLaVueToolStripMenuItem})
+        Me.ContextMenuEquipesJoueur.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.selectionnerToutToolStripMenuItem1, Me.deselectionnerToutToolStripMenuItem})
         Me.ContextMenuEquipesJoueur.Name = "ContextMenuEquipesJoueur"
         resources.ApplyResources(Me.ContextMenuEquipesJoueur, "ContextMenuEquipesJoueur")
         '
         'CopierToolStripMenuItem
         '
-        Me.CopierToolStripMenuItem.Name = "CopierToolStripMenuItem"
-        resources.ApplyResources(Me.CopierToolStripMenuItem, "CopierToolStripMenuItem")
+        Me.selectionnerToutToolStripMenuItem1.Name = "CopierToolStripMenuItem"
+        resources.ApplyResources(Me.selectionnerToutToolStripMenuItem1, "CopierToolStripMenuItem")
         '
         'CopierLaVueToolStripMenuItem
         '
-        Me.CopierLaVueToolStripMenuItem.Name = "CopierLaVueToolStripMenuItem"
-        resources.ApplyResources(Me.CopierLaVueToolStripMenuItem, "CopierLaVueToolStripMenuItem")
+        Me.deselectionnerToutToolStripMenuItem.Name = "CopierLaVueToolStripMenuItem"
+        resources.ApplyResources(Me.deselectionnerToutToolStripMenuItem, "CopierLaVueToolStripMenuItem")
         '
         'SplitContainer2
         '
@@ -371,7 +371,7 @@ Partial Class frm_Main
         '
         'SplitContainer2.Panel2
         '
-        Me.SplitContainer2.Panel2.Controls.Add(Me.GridControl_equipes)
+        Me.SplitContainer2.Panel2.Controls.Add(Me.dataGridViewConcoursClassement)
         '
         'SplitContainer3
         '
@@ -385,9 +385,9 @@ Partial Class frm_Main
         'SplitContainer3.Panel2
         '
         Me.SplitContainer3.Panel2.Controls.Add(Me.Button12)
-        Me.SplitContainer3.Panel2.Controls.Add(Me.Label17)
-        Me.SplitContainer3.Panel2.Controls.Add(Me.Button10)
-        Me.SplitContainer3.Panel2.Controls.Add(Me.Button11)
+        Me.SplitContainer3.Panel2.Controls.Add(Me.labelTour)
+        Me.SplitContainer3.Panel2.Controls.Add(Me.buttonConcoursPrecedent)
+        Me.SplitContainer3.Panel2.Controls.Add(Me.buttonConcoursSuivant)
         '
         'GridControl_match
         '
@@ -481,36 +481,36 @@ Partial Class frm_Main
         '
         'Label17
         '
-        resources.ApplyResources(Me.Label17, "Label17")
-        Me.Label17.Name = "Label17"
+        resources.ApplyResources(Me.labelTour, "Label17")
+        Me.labelTour.Name = "Label17"
         '
         'Button10
         '
-        resources.ApplyResources(Me.Button10, "Button10")
-        Me.Button10.Image = My.Resources.Resource_PCUP.media_seek_backward_2
-        Me.Button10.Name = "Button10"
-        Me.Button10.UseVisualStyleBackColor = True
+        resources.ApplyResources(Me.buttonConcoursPrecedent, "Button10")
+        Me.buttonConcoursPrecedent.Image = My.Resources.Resource_PCUP.media_seek_backward_2
+        Me.buttonConcoursPrecedent.Name = "Button10"
+        Me.buttonConcoursPrecedent.UseVisualStyleBackColor = True
         '
         'Button11
         '
-        resources.ApplyResources(Me.Button11, "Button11")
-        Me.Button11.Image = My.Resources.Resource_PCUP.media_seek_forward_2
-        Me.Button11.Name = "Button11"
-        Me.Button11.UseVisualStyleBackColor = True
+        resources.ApplyResources(Me.buttonConcoursSuivant, "Button11")
+        Me.buttonConcoursSuivant.Image = My.Resources.Resource_PCUP.media_seek_forward_2
+        Me.buttonConcoursSuivant.Name = "Button11"
+        Me.buttonConcoursSuivant.UseVisualStyleBackColor = True
         '
         'GridControl_equipes
         '
-        Me.GridControl_equipes.AllowUserToAddRows = False
-        Me.GridControl_equipes.AllowUserToDeleteRows = False
-        Me.GridControl_equipes.AllowUserToOrderColumns = True
-        Me.GridControl_equipes.AllowUserToResizeRows = False
-        Me.GridControl_equipes.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
-        Me.GridControl_equipes.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.GridControl_equipes.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ColumnThirteen, Me.ColumnFourteen, Me.ColumnFifteen, Me.ColumnSixteen, Me.ColumnSeventeen, Me.ColumnEighteen})
-        resources.ApplyResources(Me.GridControl_equipes, "GridControl_equipes")
-        Me.GridControl_equipes.Name = "GridControl_equipes"
-        Me.GridControl_equipes.ReadOnly = True
-        Me.GridControl_equipes.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.dataGridViewConcoursClassement.AllowUserToAddRows = False
+        Me.dataGridViewConcoursClassement.AllowUserToDeleteRows = False
+        Me.dataGridViewConcoursClassement.AllowUserToOrderColumns = True
+        Me.dataGridViewConcoursClassement.AllowUserToResizeRows = False
+        Me.dataGridViewConcoursClassement.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.dataGridViewConcoursClassement.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dataGridViewConcoursClassement.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ColumnThirteen, Me.ColumnFourteen, Me.ColumnFifteen, Me.ColumnSixteen, Me.ColumnSeventeen, Me.ColumnEighteen})
+        resources.ApplyResources(Me.dataGridViewConcoursClassement, "GridControl_equipes")
+        Me.dataGridViewConcoursClassement.Name = "GridControl_equipes"
+        Me.dataGridViewConcoursClassement.ReadOnly = True
+        Me.dataGridViewConcoursClassement.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         '
         'ColumnThirteen
         '
@@ -589,7 +589,7 @@ Partial Class frm_Main
         '
         resources.ApplyResources(Me.ToolStrip1, "ToolStrip1")
         Me.ToolStrip1.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btn_new, Me.btn_open, Me.btn_save, Me.btn_printer, Me.ToolStripSeparator1, Me.ToolbarBtton_add_team, Me.ToolbarBtton_add_player, Me.ToolbarBtton_add_coach, Me.ToolStripSeparator2, Me.btn_manage_sponsor})
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btn_new, Me.btn_open, Me.btn_save, Me.btn_printer, Me.ToolStripSeparator1, Me.ToolbarBtton_add_team, Me.ToolbarBtton_add_player, Me.ToolbarBtton_add_coach, Me.ToolStripSeparator2, Me.helpToolStripButton})
         Me.ToolStrip1.Name = "ToolStrip1"
         '
         'btn_new
@@ -649,9 +649,9 @@ Partial Class frm_Main
         '
         'btn_manage_sponsor
         '
-        Me.btn_manage_sponsor.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        resources.ApplyResources(Me.btn_manage_sponsor, "btn_manage_sponsor")
-        Me.btn_manage_sponsor.Name = "btn_manage_sponsor"
+        Me.helpToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        resources.ApplyResources(Me.helpToolStripButton, "btn_manage_sponsor")
+        Me.helpToolStripButton.Name = "btn_manage_sponsor"
         '
         'TabControl1
         '
@@ -682,7 +682,7 @@ Partial Class frm_Main
         Me.TabCoupeOption.Controls.Add(Me.TextBox_2)
         Me.TabCoupeOption.Controls.Add(Me.TextBox_1)
         Me.TabCoupeOption.Controls.Add(Me.lbl_imageCup)
-        Me.TabCoupeOption.Controls.Add(Me.dataGridView_prog)
+        Me.TabCoupeOption.Controls.Add(Me.dataGridViewResultatClassement)
         Me.TabCoupeOption.Controls.Add(Me.Label16)
         Me.TabCoupeOption.Controls.Add(Me.lbl_date_label)
         resources.ApplyResources(Me.TabCoupeOption, "TabCoupeOption")
@@ -722,16 +722,16 @@ Partial Class frm_Main
         '
         'dataGridView_prog
         '
-        Me.dataGridView_prog.AllowUserToAddRows = False
-        Me.dataGridView_prog.AllowUserToDeleteRows = False
-        Me.dataGridView_prog.AllowUserToResizeRows = False
-        resources.ApplyResources(Me.dataGridView_prog, "dataGridView_prog")
-        Me.dataGridView_prog.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
-        Me.dataGridView_prog.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dataGridView_prog.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ColumnNineteen, Me.ColumnTwenty, Me.ResultWonColumn, Me.ResultLostColumn, Me.PointsScoredColumn, Me.PointsConcededColumn, Me.ResultDiffColumn})
-        Me.dataGridView_prog.Name = "dataGridView_prog"
-        Me.dataGridView_prog.ReadOnly = True
-        Me.dataGridView_prog.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.dataGridViewResultatClassement.AllowUserToAddRows = False
+        Me.dataGridViewResultatClassement.AllowUserToDeleteRows = False
+        Me.dataGridViewResultatClassement.AllowUserToResizeRows = False
+        resources.ApplyResources(Me.dataGridViewResultatClassement, "dataGridView_prog")
+        Me.dataGridViewResultatClassement.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.dataGridViewResultatClassement.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dataGridViewResultatClassement.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ColumnNineteen, Me.ColumnTwenty, Me.ResultWonColumn, Me.ResultLostColumn, Me.PointsScoredColumn, Me.PointsConcededColumn, Me.ResultDiffColumn})
+        Me.dataGridViewResultatClassement.Name = "dataGridView_prog"
+        Me.dataGridViewResultatClassement.ReadOnly = True
+        Me.dataGridViewResultatClassement.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         '
         'ColumnNineteen
         '
@@ -1093,7 +1093,7 @@ Partial Class frm_Main
         Me.SplitContainer3.ResumeLayout(False)
         CType(Me.GridControl_match, System.ComponentModel.ISupportInitialize).EndInit()
         Me.MenuRVM.ResumeLayout(False)
-        CType(Me.GridControl_equipes, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dataGridViewConcoursClassement, System.ComponentModel.ISupportInitialize).EndInit()
         Me.StatusStrip1.ResumeLayout(False)
         Me.StatusStrip1.PerformLayout()
         Me.ToolStrip1.ResumeLayout(False)
@@ -1104,7 +1104,7 @@ Partial Class frm_Main
         Me.TabCoupeOption.ResumeLayout(False)
         Me.TabCoupeOption.PerformLayout()
         CType(Me.lbl_imageCup, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.dataGridView_prog, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dataGridViewResultatClassement, System.ComponentModel.ISupportInitialize).EndInit()
         Me.MainMenuStrip.ResumeLayout(False)
         Me.MainMenuStrip.PerformLayout()
         CType(Me.BindingSource_Player_team, System.ComponentModel.ISupportInitialize).EndInit()
@@ -1113,24 +1113,16 @@ Partial Class frm_Main
 
     End Sub
     Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents buttonEtiquettes As System.Windows.Forms.Button
     Friend WithEvents btn_ShareNet As System.Windows.Forms.Button
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents ButtonOne As System.Windows.Forms.Button
     Friend WithEvents ButtonTwo As System.Windows.Forms.Button
     Friend WithEvents btn_InfosEquipes As System.Windows.Forms.Button
-    Friend WithEvents btn_BreveEtape As System.Windows.Forms.Button
-    Friend WithEvents btn_SuivantEtape As System.Windows.Forms.Button
-    Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
-    Friend WithEvents btn_EffacerNom As System.Windows.Forms.Button
-    Friend WithEvents BitBtn_del_joueur As System.Windows.Forms.Button
-    Friend WithEvents txt_PrenomEquipe As System.Windows.Forms.TextBox
-    Friend WithEvents txt_NomEquipe As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
     Friend WithEvents GridControl1 As System.Windows.Forms.DataGridView
     Friend WithEvents CheckBoxColumnOne As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents ContextMenuEquipesJoueur As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents CopierLaVueToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents GridControl_match As System.Windows.Forms.DataGridView
     Friend WithEvents CheckBoxColumnTwo As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents ColumnSeven As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -1143,10 +1135,6 @@ Partial Class frm_Main
     Friend WithEvents MenuRVM As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents RafraichirLaVueToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Button12 As System.Windows.Forms.Button
-    Friend WithEvents Label17 As System.Windows.Forms.Label
-    Friend WithEvents Button10 As System.Windows.Forms.Button
-    Friend WithEvents Button11 As System.Windows.Forms.Button
-    Friend WithEvents GridControl_equipes As System.Windows.Forms.DataGridView
     Friend WithEvents ColumnThirteen As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ColumnFourteen As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ColumnFifteen As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -1166,7 +1154,6 @@ Partial Class frm_Main
     Friend WithEvents ToolbarBtton_add_team As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolbarBtton_add_player As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolbarBtton_add_coach As System.Windows.Forms.ToolStripButton
-    Friend WithEvents btn_manage_sponsor As System.Windows.Forms.ToolStripButton
     Friend WithEvents TabPage_Equipes_Joueurs As System.Windows.Forms.TabPage
     Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
     Friend WithEvents TabCoupeOption As System.Windows.Forms.TabPage
@@ -1174,7 +1161,6 @@ Partial Class frm_Main
     Friend WithEvents TextBox_2 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox_1 As System.Windows.Forms.TextBox
     Friend WithEvents lbl_imageCup As System.Windows.Forms.PictureBox
-    Friend WithEvents dataGridView_prog As System.Windows.Forms.DataGridView
     Friend WithEvents ColumnNineteen As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ColumnTwenty As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ResultWonColumn As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -17,7 +17,7 @@ Partial Public Class frm_Main
         If e.ColumnIndex >= 0 And e.RowIndex >= 0 Then
             ' Header cells have index -1, so the guard keeps them out. The team code comes from
             ' the ColumnTwenty cell of the hovered row.
-            CodeEquipe = CInt(dataGridView_prog.Rows(e.RowIndex).Cells(ColumnTwenty.Name).Value)
+            CodeEquipe = CInt(dataGridViewResultatClassement.Rows(e.RowIndex).Cells(ColumnTwenty.Name).Value)
 
         End If
 
@@ -45,7 +45,7 @@ Partial Public Class frm_Main
             Next
 
 
-            dataGridView_prog.Rows(e.RowIndex).Cells(e.ColumnIndex).ToolTipText = str_Ctx
+            dataGridViewResultatClassement.Rows(e.RowIndex).Cells(e.ColumnIndex).ToolTipText = str_Ctx
 
         End If
 
@@ -292,7 +292,7 @@ Partial Public Class frm_Main
                 ' and compute the following round.
                 TourAffich = TourActuel
                 ' Affichage Entete
-                Label17.Text = NoTour & CStr(TourActuel)
+                labelTour.Text = NoTour & CStr(TourActuel)
 
                 'Affiche le dernier match
 

@@ -24,19 +24,19 @@ Partial Public Class frm_Main
             ' Entry controls unlock only after the team dialog closes with OK.
             If DialogResult = Windows.Forms.DialogResult.OK Then
                 'Traitement effectué, on autorise la saisie
-                btn_BreveEtape.Enabled = True
-                btn_SuivantEtape.Enabled = True
-                Button1.Enabled = True
-                btn_EffacerNom.Enabled = True
-                BitBtn_del_joueur.Enabled = True
-                PictureBox1.Enabled = True
+                buttonJoueurAjouter.Enabled = True
+                buttonJoueurModifier.Enabled = True
+                buttonJoueurSupprimer.Enabled = True
+                buttonJoueurRechercher.Enabled = True
+                buttonJoueursInit.Enabled = True
+                buttonEtiquettes.Enabled = True
                 btn_InfosEquipes.Enabled = True
                 btn_ShareNet.Enabled = True
                 ButtonOne.Enabled = True
                 Button12.Enabled = True
                 ButtonTwo.Enabled = True
-                Button11.Enabled = True
-                Button10.Enabled = True
+                buttonConcoursSuivant.Enabled = True
+                buttonConcoursPrecedent.Enabled = True
                 GridControl_match.Enabled = True
 
                 'Sauvegarde de l'équipe en cours
@@ -87,7 +87,7 @@ Partial Public Class frm_Main
 #Region "TEAMS GRID"
     Private Sub OnDeleteTeamClick(ByVal sender As Object, ByVal e As System.EventArgs)
         'On prépare le FILL pour le bouton supprimer
-        BtnSenderEquipe = Button1
+        BtnSenderEquipe = buttonJoueurSupprimer
         ' CurrentRow is Nothing on an empty grid, so the lookup runs only when rows exist.
         If GridControl1.Rows.Count > 0 Then
             'On recherche la cellule sélectionnée
@@ -132,14 +132,14 @@ Partial Public Class frm_Main
 
         'Join game : Your search is not understood
         'Jeu de boules :  Votre recherche n'est pas comprise
-        If Not IsNumeric(TextBox3.Text) And Not (TextBox3.Text = StringResolver.GetString(736856823)) Then
+        If Not IsNumeric(textBoxJoueurEquipe.Text) And Not (textBoxJoueurEquipe.Text = StringResolver.GetString(736856823)) Then
             MsgBox(MSGInfo, MsgBoxStyle.OkOnly)
-            TextBox3.Focus()
+            textBoxJoueurEquipe.Focus()
         Else
             GridControl1.DataSource = Nothing
 
             Dim bindingsource1 As New BindingSource
-            bindingsource1.DataSource = FileHelper.GetDTGEquipeSearch(ColEquipe, Me.TextBox3.Text, Me.txt_NomEquipe.Text, Me.txt_PrenomEquipe.Text)
+            bindingsource1.DataSource = FileHelper.GetDTGEquipeSearch(ColEquipe, Me.textBoxJoueurEquipe.Text, Me.textBoxJoueurNom.Text, Me.textBoxJoueurClub.Text)
             GridControl1.DataSource = bindingsource1
 
             ' Colours are set after binding, because the rows only exist once the new source is
@@ -175,10 +175,10 @@ Partial Public Class frm_Main
         GridControl1.DataSource = bindingsource1
         ' The search fields go back to the text the search check accepts, so a later search does
         ' not raise the message.
-        Me.TextBox3.Text = StringResolver.GetString(736856823)
-        Me.txt_PrenomEquipe.Text = StringResolver.GetString(736856823)
+        Me.textBoxJoueurEquipe.Text = StringResolver.GetString(736856823)
+        Me.textBoxJoueurClub.Text = StringResolver.GetString(736856823)
 
-        Me.txt_NomEquipe.Text = StringResolver.GetString(736856823)
+        Me.textBoxJoueurNom.Text = StringResolver.GetString(736856823)
 
         With Me.GridControl1.Rows
             ListForeColor = 0
@@ -289,14 +289,14 @@ Partial Public Class frm_Main
             End If
 
             ' Next round follows only the grid-wide check in CheckMatchGrid.
-            If TeamList.CheckMatchGrid(Me.GridControl_match, Me.GridControl_equipes) = False Then
+            If TeamList.CheckMatchGrid(Me.GridControl_match, Me.dataGridViewConcoursClassement) = False Then
                 MatchCell = False
             End If
 
             If MatchCell Then
-                Button11.Enabled = True
+                buttonConcoursSuivant.Enabled = True
             Else
-                Button11.Enabled = False
+                buttonConcoursSuivant.Enabled = False
             End If
 
         End If
@@ -308,13 +308,13 @@ Partial Public Class frm_Main
         ' Round 1 is the floor, so nothing happens there.
         If TourAffich > 1 Then
             TourAffich = TourAffich - 1
-            ResultTour = Split(CStr(TeamList.DisplayTour(TourAffich, Rencontre, TabClassement, TabMatch, Me.GridControl_match, Me.GridControl_equipes)), StringResolver.GetString(736856613), -1, CompareMethod.Text)
-            Label17.Text = StringResolver.GetString(736856904) & TourAffich
+            ResultTour = Split(CStr(TeamList.DisplayTour(TourAffich, Rencontre, TabClassement, TabMatch, Me.GridControl_match, Me.dataGridViewConcoursClassement)), StringResolver.GetString(736856613), -1, CompareMethod.Text)
+            labelTour.Text = StringResolver.GetString(736856904) & TourAffich
             ' Points are locked while a past round is shown. Next is enabled because a later round
             ' exists.
             ColumnTen.ReadOnly = True
             ColumnEleven.ReadOnly = True
-            Button11.Enabled = True
+            buttonConcoursSuivant.Enabled = True
         End If
     End Sub
 

@@ -69,7 +69,7 @@ Partial Public Class frm_Main
     Friend WithEvents buttonConcoursSuivant As System.Windows.Forms.Button
     Friend WithEvents buttonConcoursPrecedent As System.Windows.Forms.Button
     Friend WithEvents dataGridViewConcoursRencontre As System.Windows.Forms.DataGridView
-    Friend WithEvents dataGridViewConcoursCalssement As System.Windows.Forms.DataGridView
+    Friend WithEvents dataGridViewConcoursClassement As System.Windows.Forms.DataGridView
     Friend WithEvents splitContainer3 As System.Windows.Forms.SplitContainer
     Friend WithEvents labelTour As System.Windows.Forms.Label
     Friend WithEvents equipeBindingSource As System.Windows.Forms.BindingSource
@@ -80,9 +80,9 @@ Partial Public Class frm_Main
     Friend WithEvents buttonDebugCsv As System.Windows.Forms.Button
     Friend WithEvents labelResultatConcours As System.Windows.Forms.Label
     Friend WithEvents label4 As System.Windows.Forms.Label
-    Friend WithEvents dataGridViewResultatClassemnt As System.Windows.Forms.DataGridView
+    Friend WithEvents dataGridViewResultatClassement As System.Windows.Forms.DataGridView
     Friend WithEvents buttonJoueursListeArbTerr As System.Windows.Forms.Button
-    Friend WithEvents pictureBox1 As System.Windows.Forms.Button
+    Friend WithEvents pictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents textBoxResult3 As System.Windows.Forms.TextBox
     Friend WithEvents textBoxResult1 As System.Windows.Forms.TextBox
     Friend WithEvents textBoxResult2 As System.Windows.Forms.TextBox
@@ -247,23 +247,23 @@ Partial Public Class frm_Main
         AddHandler ImprimerToolStripMenuItem.Click, AddressOf OnPrintClick
         AddHandler ButtonTwo.Click, AddressOf OnDataCloseClick
         AddHandler QuitterToolStripMenuItem.Click, AddressOf OnExitClick
-        AddHandler btn_BreveEtape.Click, AddressOf OnAddTeamClick
-        AddHandler btn_SuivantEtape.Click, AddressOf OnEditTeamClick
+        AddHandler buttonJoueurAjouter.Click, AddressOf OnAddTeamClick
+        AddHandler buttonJoueurModifier.Click, AddressOf OnEditTeamClick
         AddHandler GridControl1.DoubleClick, AddressOf OnEditTeamClick
-        AddHandler Button1.Click, AddressOf OnDeleteTeamClick
-        AddHandler btn_EffacerNom.Click, AddressOf SearchTeams
-        AddHandler BitBtn_del_joueur.Click, AddressOf ResetTeamGrid
+        AddHandler buttonJoueurSupprimer.Click, AddressOf OnDeleteTeamClick
+        AddHandler buttonJoueurRechercher.Click, AddressOf SearchTeams
+        AddHandler buttonJoueursInit.Click, AddressOf ResetTeamGrid
         AddHandler GridControl1.CellContentClick, AddressOf OnFeeClick
-        AddHandler CopierToolStripMenuItem.Click, AddressOf CheckAllPayments
-        AddHandler CopierLaVueToolStripMenuItem.Click, AddressOf UncheckAllPayments
-        AddHandler PictureBox1.Click, AddressOf OnLabelsClick
-        AddHandler Button11.Click, AddressOf DrawNextRound
-        AddHandler Button10.Click, AddressOf OnPreviousRoundClick
+        AddHandler selectionnerToutToolStripMenuItem1.Click, AddressOf CheckAllPayments
+        AddHandler deselectionnerToutToolStripMenuItem.Click, AddressOf UncheckAllPayments
+        AddHandler buttonEtiquettes.Click, AddressOf OnLabelsClick
+        AddHandler buttonConcoursSuivant.Click, AddressOf DrawNextRound
+        AddHandler buttonConcoursPrecedent.Click, AddressOf OnPreviousRoundClick
         AddHandler Button12.Click, AddressOf ResetTournament
         AddHandler GridControl_match.CellEndEdit, AddressOf OnMatchCellEndEdit
         AddHandler RafraichirLaVueToolStripMenuItem.Click, AddressOf OnCurrentRoundClick
-        AddHandler dataGridView_prog.CellMouseEnter, AddressOf ShowTeamToolTip
-        AddHandler btn_manage_sponsor.Click, AddressOf ConfirmAndOpenLink
+        AddHandler dataGridViewResultatClassement.CellMouseEnter, AddressOf ShowTeamToolTip
+        AddHandler helpToolStripButton.Click, AddressOf ConfirmAndOpenLink
         AddHandler MenuItemNine.Click, AddressOf OnConfirmLinkClick
         AddHandler MenuItemOne.Click, Sub() EditFile(OptionsFConfig_path, False)
         AddHandler MenuItemTwo.Click, Sub() EditFile(pcupFile, True)
@@ -300,9 +300,9 @@ Partial Public Class frm_Main
         AutoCompleteSourceNoms = New AutoCompleteStringCollection
         If AutoCompleteFileExists() Then AutoCompleteSourceClubs = LoadAutoCompleteList("Club")
 
-        TextBox3.Text = StringResolver.GetString(736856823)
-        txt_NomEquipe.Text = StringResolver.GetString(736856823)
-        txt_PrenomEquipe.Text = StringResolver.GetString(736856823)
+        textBoxJoueurEquipe.Text = StringResolver.GetString(736856823)
+        textBoxJoueurNom.Text = StringResolver.GetString(736856823)
+        textBoxJoueurClub.Text = StringResolver.GetString(736856823)
         TeamList.Reload_Equipe(ColEquipe, GridControl1)
     End Sub
 

@@ -17,12 +17,12 @@ Public Class ConcoursTests
                    Assert.Equal("Arbitre 2", Main.ListeArbitre(2))
                    Assert.Contains("Boule Lyonnaise", Main.AutoCompleteSourceClubs.Cast(Of String)())
                    Assert.True(Directory.Exists(Main.TEMPFolder))
-                   Assert.Equal(" ", Main.TextBox3.Text)
+                   Assert.Equal(" ", Main.textBoxJoueurEquipe.Text)
                    Ui.Answer(Sub(Dialog)
                                  Assert.Same(Main.AutoCompleteSourceClubs, CType(Dialog, frm_AddTeam).ClubTextBox.AutoCompleteCustomSource)
                                  Dialog.Close()
                              End Sub)
-                   Main.btn_BreveEtape.PerformClick()
+                   Main.buttonJoueurAjouter.PerformClick()
                End Sub)
     End Sub
 
@@ -48,7 +48,7 @@ Public Class ConcoursTests
         Main.btn_new.PerformClick()
         Ui.FirstRound(Main, 3)
         Ui.Scores(Main, 4)
-        Main.Button11.PerformClick()
+        Main.buttonConcoursSuivant.PerformClick()
         Ui.Scores(Main, 11)
         Main.btn_save.PerformClick()
     End Sub
@@ -75,13 +75,13 @@ Public Class ConcoursTests
                    Ui.Answer(Ui.Choose(FileName))
                    Main.btn_open.PerformClick()
                    Assert.Equal({"Coupe", "3", "2", "2"}, {Main.NomConcours, CStr(Main.GridControl1.Rows.Count), CStr(Main.TourActuel), CStr(Main.TourAffich)})
-                   Assert.Equal(" 2", Main.Label17.Text)
+                   Assert.Equal(" 2", Main.labelTour.Text)
                    Assert.Equal(1, Main.GridControl_match.Rows.Count)
                    Assert.Equal("11", CStr(Main.GridControl_match.Rows(0).Cells(Main.ColumnEleven.Index).Value))
-                   Assert.Equal(3, Main.GridControl_equipes.Rows.Count)
+                   Assert.Equal(3, Main.dataGridViewConcoursClassement.Rows.Count)
                    Assert.Equal(2, Main.Rencontre.GetLength(0))
                    Main.TabControl1.SelectedTab = Main.TabPage2
-                   Main.Button11.PerformClick()
+                   Main.buttonConcoursSuivant.PerformClick()
                    Assert.Equal(3, Main.Rencontre.GetLength(0))
                End Sub)
     End Sub
@@ -119,10 +119,10 @@ Public Class ConcoursTests
         Dim FileName As String = TempFile("quitte.pcup")
         Ui.Run(Sub(Main)
                    SaveTwoRounds(Main, FileName)
-                   Main.PictureBox1.Focus()
+                   Main.buttonEtiquettes.Focus()
                    Ui.Answer(Sub(Dialog) Dialog.Close())
                    Main.TabControl1.SelectedTab = Main.TabPage_Equipes_Joueurs
-                   Main.PictureBox1.PerformClick()
+                   Main.buttonEtiquettes.PerformClick()
                    Assert.NotEmpty(Directory.GetFiles(Main.TEMPFolder))
                    Assert.True(Ui.Asks(DialogResult.No, AddressOf Main.Close))
                    Assert.Empty(Directory.GetFiles(Main.TEMPFolder))

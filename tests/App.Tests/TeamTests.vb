@@ -4,9 +4,9 @@ Public Class TeamTests
     Public Sub AddButtonEntersTheDialogsTeamWithTheNextNumbers()
         Ui.Run(Sub(Main)
                    Ui.Answer(Ui.Team("Alice", "Bob", "Lyon"), Ui.Team("Carla", "Dan", "Nice"), Ui.Press(DialogResult.Cancel))
-                   Main.btn_BreveEtape.PerformClick()
-                   Main.btn_BreveEtape.PerformClick()
-                   Main.btn_BreveEtape.PerformClick()
+                   Main.buttonJoueurAjouter.PerformClick()
+                   Main.buttonJoueurAjouter.PerformClick()
+                   Main.buttonJoueurAjouter.PerformClick()
                    Assert.Equal(2, Main.GridControl1.Rows.Count)
                    Dim Row As DataGridViewRow = Main.GridControl1.Rows(1)
                    Assert.Equal({"2", "False", "2", "Nice", "Carla", "Dan"}, {Main.ColumnOne, Main.CheckBoxColumnOne, Main.ColumnTwo, Main.ColumnThree, Main.ColumnFour, Main.ColumnFive}.Select(Function(C) CStr(Row.Cells(C.Index).Value)).ToArray())
@@ -22,7 +22,7 @@ Public Class TeamTests
                                  Assert.Equal("Nom2", CType(Dialog, frm_AddTeam).NameJ1TextBox.Text)
                                  Ui.Team("Zoe", "Yann", "Metz")(Dialog)
                              End Sub)
-                   Main.btn_SuivantEtape.PerformClick()
+                   Main.buttonJoueurModifier.PerformClick()
                    Assert.Equal("Zoe", CType(Main.ColEquipe("2"), cls_Equipe).Nom_1)
                    Assert.Equal("Metz", CStr(Main.GridControl1.Rows(1).Cells(Main.ColumnThree.Index).Value))
                End Sub)
@@ -31,10 +31,10 @@ Public Class TeamTests
     <Fact>
     Public Sub DeleteRemovesTheSelectedTeamAndLeavesAnEmptyGridAlone()
         Ui.Run(Sub(Main)
-                   Main.Button1.PerformClick()
+                   Main.buttonJoueurSupprimer.PerformClick()
                    Ui.Teams(Main, 3)
                    Main.GridControl1.CurrentCell = Main.GridControl1.Rows(1).Cells(Main.ColumnOne.Index)
-                   Main.Button1.PerformClick()
+                   Main.buttonJoueurSupprimer.PerformClick()
                    Assert.Equal({"1", "3"}, Main.GridControl1.Rows.Cast(Of DataGridViewRow)().Select(Function(R) CStr(R.Cells(Main.ColumnOne.Index).Value)).ToArray())
                    Assert.Equal(2, Main.ColEquipe.Count)
                End Sub)
@@ -44,17 +44,17 @@ Public Class TeamTests
     Public Sub SearchShowsTheTeamsMatchingEveryCriterionAndResetShowsAll()
         Ui.Run(Sub(Main)
                    Ui.Teams(Main, 12)
-                   Main.txt_NomEquipe.Text = "autre1"
-                   Main.btn_EffacerNom.PerformClick()
+                   Main.textBoxJoueurNom.Text = "autre1"
+                   Main.buttonJoueurRechercher.PerformClick()
                    Assert.Equal({"1", "10", "11", "12"}, Main.GridControl1.Rows.Cast(Of DataGridViewRow)().Select(Function(R) CStr(R.Cells(Main.ColumnTwo.Index).Value)).ToArray())
                    Assert.Equal(Color.GreenYellow, Main.GridControl1.Rows(0).DefaultCellStyle.BackColor)
-                   Main.TextBox3.Text = "11"
-                   Main.txt_PrenomEquipe.Text = "Club1"
-                   Main.btn_EffacerNom.PerformClick()
+                   Main.textBoxJoueurEquipe.Text = "11"
+                   Main.textBoxJoueurClub.Text = "Club1"
+                   Main.buttonJoueurRechercher.PerformClick()
                    Assert.Equal(1, Main.GridControl1.Rows.Count)
-                   Main.BitBtn_del_joueur.PerformClick()
+                   Main.buttonJoueursInit.PerformClick()
                    Assert.Equal(12, Main.GridControl1.Rows.Count)
-                   Assert.Equal(" ", Main.TextBox3.Text & Main.txt_NomEquipe.Text.Trim() & Main.txt_PrenomEquipe.Text.Trim())
+                   Assert.Equal(" ", Main.textBoxJoueurEquipe.Text & Main.textBoxJoueurNom.Text.Trim() & Main.textBoxJoueurClub.Text.Trim())
                End Sub)
     End Sub
 
@@ -62,8 +62,8 @@ Public Class TeamTests
     Public Sub ANonNumericTeamNumberShowsTheMessageAndKeepsTheGrid()
         Ui.Run(Sub(Main)
                    Ui.Teams(Main, 3)
-                   Main.TextBox3.Text = "deux"
-                   Assert.True(Ui.Asks(DialogResult.OK, AddressOf Main.btn_EffacerNom.PerformClick))
+                   Main.textBoxJoueurEquipe.Text = "deux"
+                   Assert.True(Ui.Asks(DialogResult.OK, AddressOf Main.buttonJoueurRechercher.PerformClick))
                    Assert.Equal(3, Main.GridControl1.Rows.Count)
                End Sub)
     End Sub
@@ -76,9 +76,9 @@ Public Class TeamTests
                    Main.GridControl1.CurrentCell = Cell
                    Ui.Click(Main.GridControl1, Cell)
                    Assert.Equal({"False", "True", "False"}, Main.ColEquipe.Cast(Of cls_Equipe)().Select(Function(E) E.PaieInscription).ToArray())
-                   Main.CopierToolStripMenuItem.PerformClick()
+                   Main.selectionnerToutToolStripMenuItem1.PerformClick()
                    Assert.All(Main.ColEquipe.Cast(Of cls_Equipe)(), Sub(E) Assert.Equal("True", E.PaieInscription))
-                   Main.CopierLaVueToolStripMenuItem.PerformClick()
+                   Main.deselectionnerToutToolStripMenuItem.PerformClick()
                    Assert.All(Main.ColEquipe.Cast(Of cls_Equipe)(), Sub(E) Assert.Equal("False", E.PaieInscription))
                End Sub)
     End Sub

@@ -100,7 +100,7 @@ Module Ui
     Sub FirstRound(ByVal Main As frm_Main, ByVal Count As Integer)
         Teams(Main, Count)
         Main.TabControl1.SelectedTab = Main.TabPage2
-        Main.Button11.PerformClick()
+        Main.buttonConcoursSuivant.PerformClick()
     End Sub
 
     ' Clicks in the middle of a grid's cell, as the mouse does

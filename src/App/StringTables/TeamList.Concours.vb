@@ -154,7 +154,7 @@ Partial Module TeamList
     ''' With the delete button as BtnSenderEquipe, removes the team with this Id.
     ''' </summary>
     Public Sub GetDTGEquipeSelection(ByVal Id_Equipe As Object, ByVal Coll As Collection, ByVal dgView As DataGridView)
-        If Petanque_CUP.frm_Main.BtnSenderEquipe Is Petanque_CUP.frm_Main.Button1 Then
+        If Petanque_CUP.frm_Main.BtnSenderEquipe Is Petanque_CUP.frm_Main.buttonJoueurSupprimer Then
             RemoveTeam(CInt(Id_Equipe), Coll, dgView)
         End If
     End Sub
@@ -165,8 +165,8 @@ Partial Module TeamList
     Public Sub ShowCurrentRound()
         With Petanque_CUP.frm_Main
             .TourAffich = .TourActuel
-            DisplayTour(.TourAffich, .Rencontre, .TabClassement, .TabMatch, .GridControl_match, .GridControl_equipes)
-            .Label17.Text = StringResolver.GetString(736856904) & .TourAffich
+            DisplayTour(.TourAffich, .Rencontre, .TabClassement, .TabMatch, .GridControl_match, .dataGridViewConcoursClassement)
+            .labelTour.Text = StringResolver.GetString(736856904) & .TourAffich
             .ColumnTen.ReadOnly = False
             .ColumnEleven.ReadOnly = False
         End With
@@ -183,15 +183,15 @@ Partial Module TeamList
             .TourActuel = 0
             .TourAffich = 0
             .GridControl_match.Rows.Clear()
-            .GridControl_equipes.Rows.Clear()
-            .dataGridView_prog.Rows.Clear()
+            .dataGridViewConcoursClassement.Rows.Clear()
+            .dataGridViewResultatClassement.Rows.Clear()
             .TextBox_1.Text = ""
             .TextBox_2.Text = ""
             .TextBox_DT.Text = ""
-            .Label17.Text = ""
+            .labelTour.Text = ""
             .ColumnTen.ReadOnly = False
             .ColumnEleven.ReadOnly = False
-            .Button11.Enabled = True
+            .buttonConcoursSuivant.Enabled = True
         End With
     End Sub
 
@@ -400,7 +400,7 @@ Partial Module TeamList
         With Petanque_CUP.frm_Main
             .TabClassement = CalculClassement(.ColEquipe, .TabMatch, Tour)
             GridClassement.Rows.Clear()
-            .dataGridView_prog.Rows.Clear()
+            .dataGridViewResultatClassement.Rows.Clear()
             Dim Podium() As TextBox = {.TextBox_1, .TextBox_2, .TextBox_DT}
             For Row As Integer = 0 To 2
                 Podium(Row).Text = ""
@@ -408,7 +408,7 @@ Partial Module TeamList
             For Row As Integer = 0 To .TabClassement.GetUpperBound(0)
                 Dim Ligne() As Object = {.TabClassement(Row, 0), .TabClassement(Row, 1), .TabClassement(Row, 2), .TabClassement(Row, 3), .TabClassement(Row, 4), .TabClassement(Row, 5)}
                 GridClassement.Rows.Add(Ligne)
-                .dataGridView_prog.Rows.Add({CObj(Row + 1)}.Concat(Ligne).ToArray())
+                .dataGridViewResultatClassement.Rows.Add({CObj(Row + 1)}.Concat(Ligne).ToArray())
                 If Row < 3 Then Podium(Row).Text = (Row + 1) & ". Équipe " & .TabClassement(Row, 0) & " : " & NomsEquipe(.TabClassement(Row, 0))
             Next
         End With
