@@ -56,17 +56,13 @@ Partial Public Class frm_Main
         Dim Mess As String
         Dim Quest As String
         Dim Title As String
-        Dim Lang As String
         Dim Url As String
-
-        Dim Res As DialogResult
 
         Mess = StringResolver.GetString(736856823)
         Quest = StringResolver.GetString(736856823)
         Title = StringResolver.GetString(736856823)
-        Lang = LangageUI
 
-        Select Case Lang
+        Select Case LangageUI
             Case StringResolver.GetString(736856825)
 
                 Mess = StringResolver.GetString(736856197)
@@ -108,11 +104,7 @@ Partial Public Class frm_Main
 
         Url = StringResolver.GetString(736856202)
 
-        ' MsgBox returns a MsgBoxResult, and the cast works because its Yes and No values equal
-        ' those of DialogResult.
-        Res = CType(MsgBox(Mess & StringResolver.GetString(736856780) & Url & StringResolver.GetString(736856290) & Quest, MsgBoxStyle.YesNo, Title), DialogResult)
-
-        If Res = DialogResult.Yes Then
+        If MsgBox(Mess & StringResolver.GetString(736856780) & Url & StringResolver.GetString(736856290) & Quest, MsgBoxStyle.YesNo, Title) = MsgBoxResult.Yes Then
 
             ' Process.Start with a URL opens it with the system's default handler.
             System.Diagnostics.Process.Start(Url)
@@ -129,7 +121,6 @@ Partial Public Class frm_Main
         Dim CodeEquipe As Integer
         Dim CellChecked As DataGridViewCheckBoxCell
         Dim OBjEquipe As cls_Equipe
-        Dim checkvalue As Boolean
 
         ' The team is taken from the row holding the current cell, not from e.RowIndex.
         CodeEquipe = CInt(GridControl1.Rows(GridControl1.CurrentCell.RowIndex).Cells(ColumnTwo.Name).Value)
@@ -137,10 +128,9 @@ Partial Public Class frm_Main
 
         For Each OBjEquipe In ColEquipe
             If OBjEquipe.Equipe = CodeEquipe Then
-                checkvalue = CBool(CellChecked.Value)
                 ' PaieInscription holds a string, so CStr stores "True" or "False". An unset cell
                 ' value (Nothing) goes through CBool as False.
-                OBjEquipe.PaieInscription = CStr(checkvalue)
+                OBjEquipe.PaieInscription = CStr(CBool(CellChecked.Value))
             End If
 
         Next
@@ -215,7 +205,7 @@ Partial Public Class frm_Main
 
             ' --- Appel de la fonction de tournois suisse
 
-            Dim ResTournoi As String(,) = CType(TeamList.fct_Tournois(ColEquipe, Rencontre, TabMatch, TourActuel, ListeArbitre, ListeTerrain), String(,))
+            Dim ResTournoi As String(,) = TeamList.fct_Tournois(ColEquipe, Rencontre, TabMatch, TourActuel, ListeArbitre, ListeTerrain)
 
             ' Rencontre has five columns, so Length / 5 is its row count, and NbMatch keeps that
             ' many rows minus the rows that fct_Tournois appended for this round.
@@ -309,7 +299,7 @@ Partial Public Class frm_Main
                 ' no empty row is left after the final one.
                 If CmptI < ResTournoi.Length / 5 - 1 Then
 
-                    Rencontre = CType(FileHelper.ResizeArray(Rencontre, CInt(Rencontre.Length / 5), 4), String(,))
+                    Rencontre = FileHelper.ResizeArray(Rencontre, CInt(Rencontre.Length / 5), 4)
 
                 End If
 
@@ -330,8 +320,8 @@ Partial Public Class frm_Main
 
     Private Sub CheckAllPayments(ByVal sender As Object, ByVal e As EventArgs)
 
-        Dim CheckColumn As DataGridViewCheckBoxColumn = New DataGridViewCheckBoxColumn()
-        Dim TheGrid As DataGridView = New DataGridView()
+        Dim CheckColumn As DataGridViewCheckBoxColumn
+        Dim TheGrid As DataGridView
 
         ' On TabPage_Equipes_Joueurs the check column of GridControl1 is used, and on TabPage2
         ' CheckBoxColumnTwo of GridControl_match is used.
@@ -359,8 +349,8 @@ Partial Public Class frm_Main
 
     Private Sub UncheckAllPayments(ByVal sender As Object, ByVal e As EventArgs)
 
-        Dim CheckColumn As DataGridViewCheckBoxColumn = New DataGridViewCheckBoxColumn()
-        Dim TheGrid As DataGridView = New DataGridView()
+        Dim CheckColumn As DataGridViewCheckBoxColumn
+        Dim TheGrid As DataGridView
 
         If TabControl1.SelectedTab Is TabPage_Equipes_Joueurs Then
             CheckColumn = CheckBoxColumnOne

@@ -16,13 +16,10 @@ Partial Public Class frm_Main
 
 #Region "EQUIPES"
     Private Sub StartTournament(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim MsgBoxResult As Boolean
-        MsgBoxResult = FileHelper.YesNoMsgbox(NomConcours, pcupFile, MsgBoxStyle.YesNoCancel)
         ' Nothing happens unless the prompt returns True.
-        If MsgBoxResult = True Then
-            Dim DialogResult As Windows.Forms.DialogResult = TeamList.ShowEquipeDialog()
+        If FileHelper.YesNoMsgbox(NomConcours, pcupFile, MsgBoxStyle.YesNoCancel) Then
             ' Entry controls unlock only after the team dialog closes with OK.
-            If DialogResult = Windows.Forms.DialogResult.OK Then
+            If TeamList.ShowEquipeDialog() = Windows.Forms.DialogResult.OK Then
                 'Traitement effectué, on autorise la saisie
                 buttonJoueurAjouter.Enabled = True
                 buttonJoueurModifier.Enabled = True
@@ -66,9 +63,7 @@ Partial Public Class frm_Main
 #End Region
 #Region "MENU"
     Private Sub OnExitClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim MsgBoxResult As Boolean
-        MsgBoxResult = FileHelper.YesNoMsgbox(NomConcours, pcupFile, MsgBoxStyle.YesNoCancel)
-        If MsgBoxResult = True Then
+        If FileHelper.YesNoMsgbox(NomConcours, pcupFile, MsgBoxStyle.YesNoCancel) Then
             ' End stops the process at once and raises no closing events, so the temp folder must
             ' be cleaned first.
             FileHelper.CleanTempDirectory(TEMPFolder) 'Clean the temp directory before closing the application
@@ -77,9 +72,8 @@ Partial Public Class frm_Main
     End Sub
 
     Private Sub OnFormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
-        Dim MsgBoxResult As Boolean ' Variable to store the return value.
         ' The answer does not cancel the close, so temp cleanup runs whatever is chosen.
-        MsgBoxResult = FileHelper.YesNoMsgbox(NomConcours, pcupFile, MsgBoxStyle.YesNo)
+        FileHelper.YesNoMsgbox(NomConcours, pcupFile, MsgBoxStyle.YesNo)
         FileHelper.CleanTempDirectory(TEMPFolder) 'Clean the temp directory before closing the application
     End Sub
 
@@ -304,11 +298,10 @@ Partial Public Class frm_Main
     End Sub
 
     Private Sub OnPreviousRoundClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim ResultTour(1) As String
         ' Round 1 is the floor, so nothing happens there.
         If TourAffich > 1 Then
             TourAffich = TourAffich - 1
-            ResultTour = Split(CStr(TeamList.DisplayTour(TourAffich, Rencontre, TabClassement, TabMatch, Me.GridControl_match, Me.dataGridViewConcoursClassement)), StringResolver.GetString(736856613), -1, CompareMethod.Text)
+            TeamList.DisplayTour(TourAffich, Rencontre, TabClassement, TabMatch, Me.GridControl_match, Me.dataGridViewConcoursClassement)
             labelTour.Text = StringResolver.GetString(736856904) & TourAffich
             ' Points are locked while a past round is shown. Next is enabled because a later round
             ' exists.
