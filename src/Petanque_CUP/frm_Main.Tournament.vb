@@ -71,7 +71,7 @@ Partial Public Class frm_Main
         End If
     End Sub
 
-    Private Sub OnFormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub OnMainFormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
         ' The answer does not cancel the close, so temp cleanup runs whatever is chosen.
         FileHelper.YesNoMsgbox(NomConcours, pcupFile, MsgBoxStyle.YesNo)
         FileHelper.CleanTempDirectory(TEMPFolder) 'Clean the temp directory before closing the application

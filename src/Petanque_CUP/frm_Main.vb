@@ -236,7 +236,7 @@ Partial Public Class frm_Main
     Public Sub New()
         InitializeComponent()
         AddHandler Me.Load, AddressOf OnFormLoad
-        AddHandler Me.FormClosing, AddressOf OnFormClosing
+        AddHandler Me.FormClosing, AddressOf OnMainFormClosing
         AddHandler btn_new.Click, AddressOf OnStartClick
         AddHandler ToolStripMenuItem2.Click, AddressOf StartTournament
         AddHandler btn_open.Click, AddressOf OnOpenClick
