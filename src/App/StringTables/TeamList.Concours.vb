@@ -50,9 +50,9 @@ Partial Module TeamList
             Next
             If .TabMatch IsNot Nothing Then
                 For Row As Integer = 0 To .TabMatch.GetUpperBound(0)
-                    Dim Fields(8) As String
+                    Dim Fields(.TabMatch.GetLength(1)) As String
                     Fields(0) = "Match"
-                    For Col As Integer = 0 To 7
+                    For Col As Integer = 0 To .TabMatch.GetUpperBound(1)
                         Fields(Col + 1) = .TabMatch(Row, Col)
                     Next
                     Lines.Add(Join(Fields, vbTab))
@@ -100,7 +100,7 @@ Partial Module TeamList
                 Dim TabMatch(Matchs.Count - 1, 7) As String
                 Dim Rencontre(Matchs.Count - 1, 4) As String
                 For Row As Integer = 0 To Matchs.Count - 1
-                    For Col As Integer = 0 To 7
+                    For Col As Integer = 0 To TabMatch.GetUpperBound(1)
                         TabMatch(Row, Col) = Matchs(Row)(Col + 1)
                     Next
                     Rencontre(Row, 0) = TabMatch(Row, 0)
@@ -226,7 +226,7 @@ Partial Module TeamList
 
         For Match As Integer = 0 To NbMatch - 1
             Dim Ligne() As String = {CStr(TourActuel + 1), Paires(2 * Match), Paires(2 * Match + 1), Tirer(ListeArbitre, Debut + Match), Tirer(ListeTerrain, Debut + Match)}
-            For Col As Integer = 0 To 4
+            For Col As Integer = 0 To Ligne.GetUpperBound(0)
                 Resultat(Match, Col) = Ligne(Col)
                 Rencontre(Debut + Match, Col) = Ligne(Col)
             Next
@@ -402,14 +402,14 @@ Partial Module TeamList
             GridClassement.Rows.Clear()
             .dataGridViewResultatClassement.Rows.Clear()
             Dim Podium() As TextBox = {.TextBox_1, .TextBox_2, .TextBox_DT}
-            For Row As Integer = 0 To 2
+            For Row As Integer = 0 To Podium.GetUpperBound(0)
                 Podium(Row).Text = ""
             Next
             For Row As Integer = 0 To .TabClassement.GetUpperBound(0)
                 Dim Ligne() As Object = {.TabClassement(Row, 0), .TabClassement(Row, 1), .TabClassement(Row, 2), .TabClassement(Row, 3), .TabClassement(Row, 4), .TabClassement(Row, 5)}
                 GridClassement.Rows.Add(Ligne)
                 .dataGridViewResultatClassement.Rows.Add({CObj(Row + 1)}.Concat(Ligne).ToArray())
-                If Row < 3 Then Podium(Row).Text = (Row + 1) & ". Équipe " & .TabClassement(Row, 0) & " : " & NomsEquipe(.TabClassement(Row, 0))
+                If Row < Podium.Length Then Podium(Row).Text = (Row + 1) & ". Équipe " & .TabClassement(Row, 0) & " : " & NomsEquipe(.TabClassement(Row, 0))
             Next
         End With
     End Sub
