@@ -38,9 +38,9 @@ Partial Class frm_Main
         Me.ColumnSeven = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ColumnEight = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ColumnNine = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.ColumnTen = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.columnConcoursScore1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ImageColumnOne = New System.Windows.Forms.DataGridViewImageColumn()
-        Me.ColumnEleven = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.columnConcoursScore2 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ColumnTwelve = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.MenuRVM = New System.Windows.Forms.ContextMenuStrip(Me._components)
         Me.RafraichirLaVueToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -395,7 +395,7 @@ Partial Class frm_Main
         Me.GridControl_match.AllowUserToDeleteRows = False
         Me.GridControl_match.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.GridControl_match.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.GridControl_match.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.CheckBoxColumnTwo, Me.ColumnSeven, Me.ColumnEight, Me.ColumnNine, Me.ColumnTen, Me.ImageColumnOne, Me.ColumnEleven, Me.ColumnTwelve})
+        Me.GridControl_match.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.CheckBoxColumnTwo, Me.ColumnSeven, Me.ColumnEight, Me.ColumnNine, Me.columnConcoursScore1, Me.ImageColumnOne, Me.columnConcoursScore2, Me.ColumnTwelve})
         Me.GridControl_match.ContextMenuStrip = Me.MenuRVM
         resources.ApplyResources(Me.GridControl_match, "GridControl_match")
         Me.GridControl_match.MinimumSize = New System.Drawing.Size(400, 0)
@@ -433,10 +433,10 @@ Partial Class frm_Main
         '
         'ColumnTen
         '
-        Me.ColumnTen.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
-        resources.ApplyResources(Me.ColumnTen, "ColumnTen")
-        Me.ColumnTen.MaxInputLength = 2
-        Me.ColumnTen.Name = "ColumnTen"
+        Me.columnConcoursScore1.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
+        resources.ApplyResources(Me.columnConcoursScore1, "ColumnTen")
+        Me.columnConcoursScore1.MaxInputLength = 2
+        Me.columnConcoursScore1.Name = "ColumnTen"
         '
         'ImageColumnOne
         '
@@ -448,11 +448,11 @@ Partial Class frm_Main
         '
         'ColumnEleven
         '
-        Me.ColumnEleven.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
-        resources.ApplyResources(Me.ColumnEleven, "ColumnEleven")
-        Me.ColumnEleven.MaxInputLength = 2
-        Me.ColumnEleven.Name = "ColumnEleven"
-        Me.ColumnEleven.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.columnConcoursScore2.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
+        resources.ApplyResources(Me.columnConcoursScore2, "ColumnEleven")
+        Me.columnConcoursScore2.MaxInputLength = 2
+        Me.columnConcoursScore2.Name = "ColumnEleven"
+        Me.columnConcoursScore2.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
         '
         'ColumnTwelve
         '
@@ -1128,9 +1128,7 @@ Partial Class frm_Main
     Friend WithEvents ColumnSeven As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ColumnEight As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ColumnNine As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents ColumnTen As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ImageColumnOne As System.Windows.Forms.DataGridViewImageColumn
-    Friend WithEvents ColumnEleven As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ColumnTwelve As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents MenuRVM As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents RafraichirLaVueToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -269,7 +269,7 @@ Partial Public Class frm_Main
                 End If
             Next
 
-        ElseIf Me.GridControl_match.CurrentCell.ColumnIndex = ColumnTen.Index Or Me.GridControl_match.CurrentCell.ColumnIndex = ColumnEleven.Index Then
+        ElseIf Me.GridControl_match.CurrentCell.ColumnIndex = columnConcoursScore1.Index Or Me.GridControl_match.CurrentCell.ColumnIndex = columnConcoursScore2.Index Then
 
             CasesSelectRenc = Me.GridControl_match.CurrentCell
             MatchCell = True
@@ -305,8 +305,8 @@ Partial Public Class frm_Main
             labelTour.Text = StringResolver.GetString(736856904) & TourAffich
             ' Points are locked while a past round is shown. Next is enabled because a later round
             ' exists.
-            ColumnTen.ReadOnly = True
-            ColumnEleven.ReadOnly = True
+            columnConcoursScore1.ReadOnly = True
+            columnConcoursScore2.ReadOnly = True
             buttonConcoursSuivant.Enabled = True
         End If
     End Sub

@@ -77,7 +77,7 @@ Public Class ConcoursTests
                    Assert.Equal({"Coupe", "3", "2", "2"}, {Main.NomConcours, CStr(Main.GridControl1.Rows.Count), CStr(Main.TourActuel), CStr(Main.TourAffich)})
                    Assert.Equal(" 2", Main.labelTour.Text)
                    Assert.Equal(1, Main.GridControl_match.Rows.Count)
-                   Assert.Equal("11", CStr(Main.GridControl_match.Rows(0).Cells(Main.ColumnEleven.Index).Value))
+                   Assert.Equal("11", CStr(Main.GridControl_match.Rows(0).Cells(Main.columnConcoursScore2.Index).Value))
                    Assert.Equal(3, Main.dataGridViewConcoursClassement.Rows.Count)
                    Assert.Equal(2, Main.Rencontre.GetLength(0))
                    Main.TabControl1.SelectedTab = Main.TabPage2

@@ -123,8 +123,8 @@ Module Ui
     ' Types both scores of every match of the displayed round, team 1 winning 13 to Loser
     Sub Scores(ByVal Main As frm_Main, ByVal Loser As Integer)
         For Row As Integer = 0 To Main.GridControl_match.Rows.Count - 1
-            Edit(Main.GridControl_match, Row, Main.ColumnTen, "13")
-            Edit(Main.GridControl_match, Row, Main.ColumnEleven, CStr(Loser))
+            Edit(Main.GridControl_match, Row, Main.columnConcoursScore1, "13")
+            Edit(Main.GridControl_match, Row, Main.columnConcoursScore2, CStr(Loser))
         Next
     End Sub
 

@@ -167,8 +167,8 @@ Partial Module TeamList
             .TourAffich = .TourActuel
             DisplayTour(.TourAffich, .Rencontre, .TabClassement, .TabMatch, .GridControl_match, .dataGridViewConcoursClassement)
             .labelTour.Text = StringResolver.GetString(736856904) & .TourAffich
-            .ColumnTen.ReadOnly = False
-            .ColumnEleven.ReadOnly = False
+            .columnConcoursScore1.ReadOnly = False
+            .columnConcoursScore2.ReadOnly = False
         End With
     End Sub
 
@@ -189,8 +189,8 @@ Partial Module TeamList
             .TextBox_2.Text = ""
             .TextBox_DT.Text = ""
             .labelTour.Text = ""
-            .ColumnTen.ReadOnly = False
-            .ColumnEleven.ReadOnly = False
+            .columnConcoursScore1.ReadOnly = False
+            .columnConcoursScore2.ReadOnly = False
             .buttonConcoursSuivant.Enabled = True
         End With
     End Sub
@@ -289,8 +289,8 @@ Partial Module TeamList
         With Petanque_CUP.frm_Main
             For Each Row As DataGridViewRow In Grid.Rows
                 Dim Equipe1 As String = Split(CStr(Row.Cells(.ColumnNine.Index).Value), StringResolver.GetString(736856301))(1)
-                Dim Score1 As String = CStr(Row.Cells(.ColumnTen.Index).Value)
-                Dim Score2 As String = CStr(Row.Cells(.ColumnEleven.Index).Value)
+                Dim Score1 As String = CStr(Row.Cells(.columnConcoursScore1.Index).Value)
+                Dim Score2 As String = CStr(Row.Cells(.columnConcoursScore2.Index).Value)
                 For Index As Integer = 0 To .TabMatch.GetUpperBound(0)
                     If .TabMatch(Index, 0) = CStr(.TourAffich) And .TabMatch(Index, 1) = Equipe1 Then
                         .TabMatch(Index, 3) = Score1
@@ -318,8 +318,8 @@ Partial Module TeamList
                         Row.Cells(.ColumnSeven.Index).Value = TabMatch(Index, 5)
                         Row.Cells(.ColumnEight.Index).Value = TabMatch(Index, 6)
                         Row.Cells(.ColumnNine.Index).Value = StringResolver.GetString(736856905) & TabMatch(Index, 1) & StringResolver.GetString(736856297) & NomsEquipe(TabMatch(Index, 1))
-                        Row.Cells(.ColumnTen.Index).Value = TabMatch(Index, 3)
-                        Row.Cells(.ColumnEleven.Index).Value = TabMatch(Index, 4)
+                        Row.Cells(.columnConcoursScore1.Index).Value = TabMatch(Index, 3)
+                        Row.Cells(.columnConcoursScore2.Index).Value = TabMatch(Index, 4)
                         Row.Cells(.ColumnTwelve.Index).Value = StringResolver.GetString(736856905) & TabMatch(Index, 2) & StringResolver.GetString(736856297) & NomsEquipe(TabMatch(Index, 2))
                     End If
                 Next
