@@ -31,20 +31,20 @@ Partial Module TeamList
 
     Public Sub RemoveTeam(ByVal Id_Equipe As Integer, ByVal Coll As Collection, dgView As DataGridView)
         Dim Ctr As Integer
-        Dim bonkey As Integer
+        Dim IndexToRemove As Integer
         Dim collTemp As Petanque_CUP.cls_Equipe
 
         If Coll.Count > 0 Then
-            bonkey = 0
+            IndexToRemove = 0
             ' Collection indexes start at 1. If several items share the Id, the last match is
             ' removed.
             For Ctr = 1 To Coll.Count
                 collTemp = Coll.Item(Ctr)
                 If collTemp.Id = Id_Equipe Then
-                    bonkey = Ctr
+                    IndexToRemove = Ctr
                 End If
             Next
-            Coll.Remove(bonkey)
+            Coll.Remove(IndexToRemove)
             Reload_Equipe(Coll, dgView)
         End If
 
